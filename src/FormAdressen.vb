@@ -1,0 +1,52 @@
+Public Class FormAdressen
+    Private Sub FormAdressen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Binds to the main form's address data, so the list shows the contacts held there.
+        DataGridView1.DataSource = FormMain.DataSetAdressen
+        DataGridView1.DataMember = "Adressen"
+
+    End Sub
+
+    Private Sub DataGridView1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+
+    End Sub
+
+    Private Sub dataGridView1_CellFormatting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
+
+        ' DBNull-Objekt explizit in NULL-Verweis konvertieren
+        Dim cellValue As String = TryCast(e.Value, String)
+
+        ' DBNull cells are shown as the style's null value.
+        If IsDBNull(e.Value) Then
+            e.Value = e.CellStyle.NullValue
+            DataGridView1.SelectedCells.Item(0).Value = e.CellStyle.NullValue
+            e.FormattingApplied = True
+        End If
+    End Sub
+
+
+    Private Sub DataGridView1_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseDoubleClick
+
+        ' A double-click on the column header reports row index -1, which Rows() would reject.
+        If e.RowIndex < 0 Then Exit Sub
+
+        ' Cell indices follow the column order set in the designer: 0 Anrede, 1 Firma through 9
+        ' Ort, 10 Kategorie. Reordering the columns changes which field lands in which box.
+        FormMain.TextBoxAbsFirma.Text = DataGridView1.Rows(e.RowIndex).Cells(1).Value
+        FormMain.TextBoxAbsVorname.Text = DataGridView1.Rows(e.RowIndex).Cells(2).Value
+        FormMain.TextBoxAbsName.Text = DataGridView1.Rows(e.RowIndex).Cells(3).Value
+        FormMain.TextBoxAbsPos.Text = DataGridView1.Rows(e.RowIndex).Cells(4).Value
+        FormMain.TextBoxAbsPostfach.Text = DataGridView1.Rows(e.RowIndex).Cells(5).Value
+        FormMain.TextBoxAbsStraße.Text = DataGridView1.Rows(e.RowIndex).Cells(6).Value
+        FormMain.TextBoxAbsLand.Text = DataGridView1.Rows(e.RowIndex).Cells(7).Value
+        FormMain.TextBoxAbsPLZ.Text = DataGridView1.Rows(e.RowIndex).Cells(8).Value
+        FormMain.TextBoxAbsOrt.Text = DataGridView1.Rows(e.RowIndex).Cells(9).Value
+        FormMain.ComboBoxAnrede.Text = DataGridView1.Rows(e.RowIndex).Cells(0).Value
+        FormMain.ComboBoxKategorie.Text = DataGridView1.Rows(e.RowIndex).Cells(10).Value
+        Me.Close()
+
+    End Sub
+
+    Private Sub DataGridView1_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView1.MouseDoubleClick
+
+    End Sub
+End Class
