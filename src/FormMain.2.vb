@@ -49,7 +49,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PictureBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
         ' Only BmpText is checked for Nothing, but BmpBack.Height is also read below, so BmpBack
         ' must be set whenever BmpText is.
         If Not IsNothing(prg.BmpText) Then
@@ -76,7 +76,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub TextBoxFirma_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxFirma_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxFirma.TextChanged
         ' The Focused check means only the user's typing restarts the timer. Text set by code
         ' while the box is unfocused does not trigger a refresh.
         If TextBoxFirma.Focused Then
@@ -95,7 +95,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub TextBoxName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxName.TextChanged
         If TextBoxName.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
@@ -103,56 +103,56 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub TextBoxZusatz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxZusatz_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxZusatz.TextChanged
         If TextBoxZusatz.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
         End If
     End Sub
 
-    Private Sub TextBoxStraße_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxStraße_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxStraße.TextChanged
         If TextBoxStraße.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
         End If
     End Sub
 
-    Private Sub TextBoxOrt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxOrt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxOrt.TextChanged
         If TextBoxOrt.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
         End If
     End Sub
 
-    Private Sub TextBoxTelefon_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxTelefon_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxTelefon.TextChanged
         If TextBoxTelefon.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
         End If
     End Sub
 
-    Private Sub TextBoxMobil_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxMobil_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxMobil.TextChanged
         If TextBoxMobil.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
         End If
     End Sub
 
-    Private Sub TextBoxFax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxFax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxFax.TextChanged
         If TextBoxFax.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
         End If
     End Sub
 
-    Private Sub TextBoxMail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxMail_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxMail.TextChanged
         If TextBoxMail.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
         End If
     End Sub
 
-    Private Sub TextBoxHomepage_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TextBoxHomepage_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxHomepage.TextChanged
         If TextBoxHomepage.Focused Then
             TimerRefresh.Stop()
             TimerRefresh.Start()
@@ -218,7 +218,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub ButtonMusterVor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonMusterVor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMusterVor.Click
         ' MusterBild stays within 0..Muster.GetUpperBound(0).
         If My.Settings.MusterBild < prg.Muster.GetUpperBound(0) Then
             My.Settings.MusterBild += 1
@@ -234,7 +234,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub ButtonMusterZurück_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonMusterZurück_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMusterZurück.Click
         If My.Settings.MusterBild > 0 Then
             My.Settings.MusterBild -= 1
         End If
@@ -248,7 +248,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub ButtonMusterVor_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ButtonMusterVor_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonMusterVor.MouseDown
         TimerMuster.Start()
     End Sub
 
@@ -257,7 +257,7 @@ Partial Public Class FormMain
     ''' focus, so the pressed button must take focus on MouseDown. Each button's MouseUp and
     ''' MouseLeave stop the timer.
     ''' </summary>
-    Private Sub TimerMuster_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimerMuster_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerMuster.Tick
         If ButtonMusterVor.Focused Then
             ' Repeat steps stay within 0..upper bound but, unlike the Click handlers, they do not
             ' reset Musterart.
@@ -287,27 +287,27 @@ Partial Public Class FormMain
         End If
     End Sub
 
-    Private Sub ButtonMusterVor_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonMusterVor_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMusterVor.MouseLeave
         TimerMuster.Stop()
     End Sub
 
-    Private Sub ButtonMusterVor_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ButtonMusterVor_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonMusterVor.MouseUp
         TimerMuster.Stop()
     End Sub
 
-    Private Sub ButtonMusterZurück_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ButtonMusterZurück_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonMusterZurück.MouseDown
         TimerMuster.Start()
     End Sub
 
-    Private Sub ButtonMusterZurück_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonMusterZurück_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMusterZurück.MouseLeave
         TimerMuster.Stop()
     End Sub
 
-    Private Sub ButtonMusterZurück_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ButtonMusterZurück_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonMusterZurück.MouseUp
         TimerMuster.Stop()
     End Sub
 
-    Private Sub PanelUnten_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PanelUnten_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelUnten.Paint
         ' An empty string is passed as the title text for this panel.
         prg.paintGlastitel(e.Graphics, PanelUnten.Size, "")
     End Sub
@@ -317,7 +317,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub TrackBarHelligkeit_Scroll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TrackBarHelligkeit_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBarHelligkeit.Scroll
         ' / is floating-point division, so track value 7 is stored as 0.7 rather than truncated to
         ' 0.
         My.Settings.MusterHelligkeit = TrackBarHelligkeit.Value / 10
@@ -325,7 +325,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub ButtonSchnittZurück_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSchnittZurück_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSchnittZurück.Click
         If My.Settings.MusterSchnitt > 0 Then
             My.Settings.MusterSchnitt -= 1
         End If
@@ -336,7 +336,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub ButtonSchnittVor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSchnittVor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSchnittVor.Click
         If My.Settings.MusterSchnitt < prg.Schnitt.GetUpperBound(0) Then
             My.Settings.MusterSchnitt += 1
         End If
@@ -348,27 +348,27 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub ButtonSchnittZurück_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ButtonSchnittZurück_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSchnittZurück.MouseDown
         TimerMuster.Start()
     End Sub
 
-    Private Sub ButtonSchnittVor_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ButtonSchnittVor_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSchnittVor.MouseDown
         TimerMuster.Start()
     End Sub
 
-    Private Sub ButtonSchnittVor_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSchnittVor_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSchnittVor.MouseLeave
         TimerMuster.Stop()
     End Sub
 
-    Private Sub ButtonSchnittVor_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ButtonSchnittVor_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSchnittVor.MouseUp
         TimerMuster.Stop()
     End Sub
 
-    Private Sub ButtonSchnittZurück_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSchnittZurück_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonSchnittZurück.MouseLeave
         TimerMuster.Stop()
     End Sub
 
-    Private Sub ButtonSchnittZurück_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ButtonSchnittZurück_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ButtonSchnittZurück.MouseUp
         TimerMuster.Stop()
     End Sub
 
@@ -385,7 +385,7 @@ Partial Public Class FormMain
         FormBestellen.ShowDialog()
     End Sub
 
-    Private Sub TrackBarTransparenz_Scroll(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TrackBarTransparenz_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles TrackBarTransparenz.Scroll
         ' Unlike Helligkeit, the transparency is stored as the raw track value with no scaling.
         My.Settings.MusterTransparenz = TrackBarTransparenz.Value
         PanelMusterBild.Invalidate()
@@ -406,7 +406,7 @@ Partial Public Class FormMain
         End Try
     End Sub
 
-    Private Sub HilfeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HilfeToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HilfeToolStripMenuItem1.Click
         Help.ShowHelp(Me, HelpProvider1.HelpNamespace)
     End Sub
 

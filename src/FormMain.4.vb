@@ -9,7 +9,7 @@ Partial Public Class FormMain
     ''' ReadInt32 or ReadBoolean, shifts every later field. A read that throws ends the load, but
     ''' settings assigned before it keep their new values.
     ''' </summary>
-    Private Sub LadenToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub LadenToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LadenToolStripMenuItem.Click
         Dim ofd As New OpenFileDialog
         ofd.Filter = ("Briefdatei *.Fixbrief|*.Fixbrief")
         If System.IO.Directory.Exists(My.Settings.Verzeichnis) Then ofd.InitialDirectory = My.Settings.Verzeichnis
@@ -487,7 +487,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub TextBoxBrief_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBoxBrief_TextChanged(sender As Object, e As EventArgs) Handles TextBoxBrief.TextChanged
         My.Settings.Brieftext = TextBoxBrief.Text
     End Sub
 

@@ -36,7 +36,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub FormMain_Resize(sender As System.Object, e As System.EventArgs)
+    Private Sub FormMain_Resize(sender As System.Object, e As System.EventArgs) Handles Me.Resize
 
 
         ' Refresh repaints both pattern panels at once during the resize, rather than queuing the
@@ -65,7 +65,7 @@ Partial Public Class FormMain
         prg.createVisitenkarte()
     End Sub
 
-    Private Sub PictureBox1_Resize(sender As System.Object, e As System.EventArgs)
+    Private Sub PictureBox1_Resize(sender As System.Object, e As System.EventArgs) Handles PictureBox1.Resize
         Try
             ' A resize can arrive before the text bitmap exists. Bitmaps and the card are rebuilt
             ' only once BmpText has been created.

@@ -26,9 +26,47 @@ Partial Public Class FormMain
     Friend WithEvents DesignSpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItemLernvideo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ButtonUpdate As System.Windows.Forms.Button
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents DateiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents DruckenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents BeendenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HilfeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HilfeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents LabelHelligkeit As System.Windows.Forms.Label
+    Friend WithEvents LabelTransparenz As System.Windows.Forms.Label
+
+    Private components As System.ComponentModel.IContainer
+    ' Zahl der kleinen Musterknöpfe je Seite, aus der Breite der Musterleisten berechnet.
+    Private anzahlmusterbuttons As Integer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
 
 #Region "init und abschluss und Programmdurchlaufzähler"
-    Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Try
             ' Any exception here skips the remaining steps, including writing the address list.
@@ -57,7 +95,7 @@ Partial Public Class FormMain
         End Try
     End Sub
 
-    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         init()
 
         Try
@@ -170,7 +208,7 @@ Partial Public Class FormMain
 #End Region
 
 #Region "Kästchen und Buttons zum ändern des Musters"
-    Private Sub PanelMusterBild_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelMusterBild_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelMusterBild.MouseDown
         Dim tmp As Integer = -1
         ' The vertical band matches thumbnails drawn at y 18 with height 50. Clicks outside it
         ' leave tmp at -1, so nothing changes.
@@ -208,7 +246,7 @@ Partial Public Class FormMain
     End Sub
 
 
-    Private Sub PanelMusterBild_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PanelMusterBild_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelMusterBild.Paint
         Try
             Dim Rec_gr As New Rectangle
             Rec_gr.Width = PanelMusterBild.Width - 150
@@ -241,7 +279,7 @@ Partial Public Class FormMain
     End Sub
 
 
-    Private Sub PanelMusterSchnitt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub PanelMusterSchnitt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelMusterSchnitt.MouseDown
         Dim tmp As Integer = -1
         If e.Y > 17 And e.Y < 68 Then
             For m = 1 To anzahlmusterbuttons
@@ -265,7 +303,7 @@ Partial Public Class FormMain
         End If
     End Sub
 
-    Private Sub PanelMusterSchnitt_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub PanelMusterSchnitt_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelMusterSchnitt.Paint
         Try
             Dim Rec_gr As New Rectangle
             Rec_gr.Width = PanelMusterSchnitt.Width - 150
@@ -298,11 +336,11 @@ Partial Public Class FormMain
 #End Region
 
 
-    Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub DruckenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DruckenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DruckenToolStripMenuItem.Click
         FormDrucken.ShowDialog()
     End Sub
 

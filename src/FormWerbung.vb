@@ -20,7 +20,7 @@ Public Class FormWerbung
         Me.Close()
     End Sub
 
-    Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
         e.Graphics.FillRectangle(New Drawing2D.LinearGradientBrush(e.ClipRectangle, Color.LightYellow, Color.Orange, Drawing2D.LinearGradientMode.Vertical), e.ClipRectangle)
     End Sub
 
