@@ -12,9 +12,9 @@ Public Module ModuleInit
 
         setting.load()
 
-        'Programmverzeichnis, darin die Muster
-        Dim pfad As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\SYDENOR\" & _
-            My.Settings.Programmname & Left(My.Settings.Programmversion, InStr(My.Settings.Programmversion, ".") - 1) & "\"
+        'Programmverzeichnis, darin die Muster (mit dem Trennzeichen des Systems, das auch GDI+ versteht)
+        Dim pfad As String = System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "SYDENOR", _
+            My.Settings.Programmname & Left(My.Settings.Programmversion, InStr(My.Settings.Programmversion, ".") - 1)) & System.IO.Path.DirectorySeparatorChar
         If Not System.IO.Directory.Exists(pfad) Then System.IO.Directory.CreateDirectory(pfad)
         prg.PfadMuster = pfad
 
