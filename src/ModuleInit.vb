@@ -107,7 +107,7 @@ Public Module ModuleInit
         gp.FillMode = FillMode.Winding '28 Herz
         gp.AddEllipse(0, 0, 54, 54)
         gp.AddEllipse(46, 0, 54, 54)
-        gp.AddPolygon(New PointF() {New PointF(4, 40), New PointF(96, 40), New PointF(50, 100)})
+        gp.AddPolygon(New PointF() {New PointF(96, 40), New PointF(4, 40), New PointF(50, 100)})
         prg.addPath(gp) : gp.Reset()
         gp.AddEllipse(0, 0, 100, 100) '29 Ring
         gp.AddEllipse(20, 20, 60, 60)

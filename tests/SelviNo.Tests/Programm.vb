@@ -101,6 +101,52 @@ Friend Module Programm
         Return c.Controls.OfType(Of Button)().Concat(c.Controls.Cast(Of Control)().SelectMany(Function(k) Knöpfe(k)))
     End Function
 
+    ''' <summary>Eine Kopie der Briefvorschau (prg.BmpText).</summary>
+    Public Function Vorschau() As Bitmap
+        Return Ui(Function() New Bitmap(ModuleInit.prg.BmpText))
+    End Function
+
+    ''' <summary>Gleich, wenn beide Bilder Pixel für Pixel übereinstimmen.</summary>
+    Public Function Gleich(ByVal a As Bitmap, ByVal b As Bitmap) As Boolean
+        If a.Size <> b.Size Then Return False
+        For y = 0 To a.Height - 1
+            For x = 0 To a.Width - 1
+                If a.GetPixel(x, y) <> b.GetPixel(x, y) Then Return False
+            Next
+        Next
+        Return True
+    End Function
+
+    ''' <summary>Löst ein geschütztes On-Ereignis eines Steuerelements aus, wie es Maus oder Tastatur täten.</summary>
+    Public Sub Auslösen(ByVal steuerelement As Object, ByVal ereignis As String, ByVal argumente As EventArgs)
+        Ui(Sub() steuerelement.GetType().GetMethod(ereignis, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {argumente.GetType()}, Nothing).Invoke(steuerelement, New Object() {argumente}))
+    End Sub
+
+    Public Function Maus(ByVal x As Integer, ByVal y As Integer) As MouseEventArgs
+        Return New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
+    End Function
+
+    ''' <summary>Gibt im offenen Dateidialog den Pfad ein und bestätigt mit Save oder Open.</summary>
+    Public Sub DateiWählen(ByVal pfad As String)
+        Dim dialog = Offen("DialogForm")
+        Ui(Sub() dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = pfad)
+        Dim knopf = Ui(Function() dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" Or b.Text = "Open").Text)
+        Klicke(dialog, knopf)
+    End Sub
+
+    ''' <summary>Wartet auf ein Meldungsfenster, gibt seinen Text zurück und klickt den Knopf.</summary>
+    Public Function Antworte(ByVal knopf As String) As String
+        Dim meldung = Offen("MessageBoxForm")
+        Dim text = Ui(Function() String.Join(" ", meldung.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+        Klicke(meldung, knopf)
+        Return text
+    End Function
+
+    ''' <summary>Wartet, bis die Bedingung auf dem Programmthread gilt.</summary>
+    Public Sub WartenBis(ByVal bedingung As Func(Of Boolean))
+        Warten(Function() If(Ui(bedingung), CObj(True), Nothing))
+    End Sub
+
     Private Function Warten(ByVal suche As Func(Of Object)) As Object
         Dim bis = DateTime.Now.AddSeconds(60)
         Do
