@@ -2596,7 +2596,9 @@ Public Class ClassPrg
         Try
 
             'Prüfung, ob eine neue Version vorhanden ist
-            xmlDokument.Load(Xml.XmlReader.Create("http://updates.example/download/version.xml", xmlEinstellungen))
+            Using quelle As Xml.XmlReader = Xml.XmlReader.Create("http://updates.example/download/version.xml", xmlEinstellungen)
+                xmlDokument.Load(quelle)
+            End Using
 
             ReadXML = New Xml.XmlNodeReader(xmlDokument)
 
@@ -2665,7 +2667,9 @@ Public Class ClassPrg
 
             If prg.vollversion Then
                 xmlDokumentV = New Xml.XmlDocument
-                xmlDokumentV.Load(Xml.XmlReader.Create("http://updates.example/download/vliste.xml", xmlEinstellungen))
+                Using quelle As Xml.XmlReader = Xml.XmlReader.Create("http://updates.example/download/vliste.xml", xmlEinstellungen)
+                    xmlDokumentV.Load(quelle)
+                End Using
                 ReadXMLV = New Xml.XmlNodeReader(xmlDokumentV)
 
                 My.Settings.NichtGezahlt = False

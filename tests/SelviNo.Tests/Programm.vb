@@ -11,6 +11,7 @@ Imports SelviNo
 Friend Module Programm
 
     Private haupt As FormMain
+    Public ServerPort As Integer
 
     Public ReadOnly Property Einstellungen As SelviNo.My.MySettings
         Get
@@ -42,6 +43,15 @@ Friend Module Programm
             IO.File.Delete(f)
         Next
         MusterAnlegen(2)
+        ' Der Stand-in-Server aus stubs/ als Proxy, wie http_proxy beim Programmstart laut README.
+        Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        frei.Start()
+        ServerPort = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
+        frei.Stop()
+        Dim server As New Thread(Sub() UpdateServer.Server.Main(New String() {ServerPort.ToString()}))
+        server.IsBackground = True
+        server.Start()
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("127.0.0.1", ServerPort)
         Dim t As New Thread(Sub()
                                 ' Ein Fehler im Programm erscheint in der Testausgabe statt in Monos Fehlerdialog.
                                 AddHandler Application.ThreadException, Sub(o, e) Console.Error.WriteLine(e.Exception.ToString())
@@ -137,7 +147,9 @@ Friend Module Programm
     ''' <summary>Wartet auf ein Meldungsfenster, gibt seinen Text zurück und klickt den Knopf.</summary>
     Public Function Antworte(ByVal knopf As String) As String
         Dim meldung = Offen("MessageBoxForm")
-        Dim text = Ui(Function() String.Join(" ", meldung.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+        ' Mono zeichnet den Text selbst; er steht in einem Feld des Meldungsfensters.
+        Dim text = Ui(Function() meldung.Text & " " & String.Join(" ", meldung.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                                     .Where(Function(feld) feld.FieldType Is GetType(String)).Select(Function(feld) feld.GetValue(meldung))))
         Klicke(meldung, knopf)
         Return text
     End Function
