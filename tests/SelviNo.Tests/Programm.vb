@@ -139,6 +139,8 @@ Friend Module Programm
     ''' <summary>Gibt im offenen Dateidialog den Pfad ein und bestätigt mit Save oder Open.</summary>
     Public Sub DateiWählen(ByVal pfad As String)
         Dim dialog = Offen("DialogForm")
+        ' Mono füllt die Dateiliste im Hintergrund; ein Klick davor bleibt hängen.
+        Thread.Sleep(1000)
         Ui(Sub() dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = pfad)
         Dim knopf = Ui(Function() dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" Or b.Text = "Open").Text)
         Klicke(dialog, knopf)
