@@ -52,9 +52,9 @@ Partial Class FormAdressen
         'DataGridView1
         '
         Me.DataGridView1.AutoGenerateColumns = False
-        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridView1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.AnredeDataGridViewTextBoxColumn, Me.FirmaDataGridViewTextBoxColumn, Me.VornameDataGridViewTextBoxColumn, Me.NachnameDataGridViewTextBoxColumn, Me.PositionDataGridViewTextBoxColumn, Me.PostfachDataGridViewTextBoxColumn, Me.StraßeDataGridViewTextBoxColumn, Me.LandDataGridViewTextBoxColumn, Me.PostleitzahlDataGridViewTextBoxColumn, Me.OrtDataGridViewTextBoxColumn, Me.Kategorie})
+        Me.DataGridView1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.DataGridView1.DataSource = Me.AdressenBindingSource
         Me.DataGridView1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView1.Location = New System.Drawing.Point(0, 0)

@@ -376,7 +376,7 @@ Partial Public Class FormMain
     Private Sub ButtonAdresseLöschen_Click(sender As System.Object, e As System.EventArgs) Handles ButtonAdresseLöschen.Click
         If DataGridView1.SelectedRows.Count > 0 Then
             ' Only the first selected row is removed, even when several are selected.
-            DataGridView1.Rows.Remove(DataGridView1.SelectedRows(0))
+            AdressenBindingSource1.RemoveAt(DataGridView1.SelectedRows(0).Index)
         End If
     End Sub
 
