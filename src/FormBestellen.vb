@@ -19,8 +19,13 @@ Public Class FormBestellen
     End Sub
 
     Private Sub ButtonFreischalten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFreischalten.Click
-        ' Nur ein Freischaltcode, den prg.Lizenz annimmt, macht die Vollversion.
-        If prg.Lizenz(TextBoxRechnungsnummer.Text, TextBoxKey.Text, TextBoxCode.Text) Then
+        ' Nur ein Freischaltcode, den prg.Lizenz annimmt, macht die Vollversion; ein Fehler der Prüfung gilt als Ablehnung.
+        Dim gültig As Boolean = False
+        Try
+            gültig = prg.Lizenz(TextBoxRechnungsnummer.Text, TextBoxKey.Text, TextBoxCode.Text)
+        Catch ex As Exception
+        End Try
+        If gültig Then
             setting.Rechnungsnummer = TextBoxRechnungsnummer.Text
             setting.Code = TextBoxCode.Text
             setting.Key = TextBoxKey.Text

@@ -161,7 +161,7 @@ Friend Module Programm
         Warten(Function() If(Ui(bedingung), CObj(True), Nothing))
     End Sub
 
-    Private Function Warten(ByVal suche As Func(Of Object)) As Object
+    Public Function Warten(ByVal suche As Func(Of Object)) As Object
         Dim bis = DateTime.Now.AddSeconds(60)
         Do
             Dim gefunden = suche()
