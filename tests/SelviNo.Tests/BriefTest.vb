@@ -5,6 +5,10 @@ Public Class BriefTest
 
     Private ReadOnly f As FormMain = Hauptform()
 
+    Public Sub New()
+        Ui(Sub() f.TabControl1.SelectTab(0))
+    End Sub
+
     <Fact>
     Public Sub TippenImAbsenderZeichnetNachDerPauseNeu()
         Dim vorher = Vorschau()

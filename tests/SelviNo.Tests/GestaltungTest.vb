@@ -5,6 +5,10 @@ Public Class GestaltungTest
 
     Private ReadOnly f As FormMain = Hauptform()
 
+    Public Sub New()
+        Ui(Sub() f.TabControl1.SelectTab(0))
+    End Sub
+
     Private Shared Function Bilddatei() As String
         Dim pfad = IO.Path.Combine(IO.Path.GetTempPath(), "selvino-logo.jpg")
         Using b As New Bitmap(60, 30)

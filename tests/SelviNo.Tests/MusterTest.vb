@@ -6,6 +6,7 @@ Public Class MusterTest
     Private ReadOnly f As FormMain = Hauptform()
 
     Public Sub New()
+        Ui(Sub() f.TabControl1.SelectTab(0))
         Ui(Sub() f.ButtonMusterLöschen.PerformClick())
         ' Die Knöpfe der Musterleisten zählt erst deren Paint; ein Mensch klickt nie vorher.
         WartenBis(Function() CInt(GetType(FormMain).GetField("anzahlmusterbuttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)) > 0)
