@@ -101,6 +101,9 @@ Public Class AbschlussTest
 
     <Fact>
     Public Sub SchließenSpeichertAllesUndZeigtDieHinweise()
+        ' Wie beim ersten Start: keine gespeicherten Einstellungen, alle mit ihren Vorgabewerten.
+        IO.File.Delete(Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath)
+        Einstellungen.Reload()
         Dim datei = IO.Path.Combine(IO.Path.GetTempPath(), "selvino-" & Guid.NewGuid().ToString("N") & ".sfadr")
         Einstellungen.DateiAdressen = datei
         Einstellungen.DialogMeinung = False
@@ -118,7 +121,13 @@ Public Class AbschlussTest
         Klicke(Offen("FormWerbung"), "Schließen")
         Fertig(laufend)
         Assert.True(IO.File.Exists(IO.Path.Combine(Programmordner, "config.ini")))
-        Assert.Equal("Beim Schließen gespeichert", New SelviNo.My.MySettings().Firma)
+        ' Beim Programmende speichert My.Application die Einstellungen noch einmal (SaveMySettingsOnExit).
+        Einstellungen.Save()
+        ' Beim nächsten Start gelesen: die geänderte und die unberührten Einstellungen.
+        Dim nächsterStart As New SelviNo.My.MySettings()
+        Assert.Equal("Beim Schließen gespeichert", nächsterStart.Firma)
+        Assert.Equal("Vorname Nachname", nächsterStart.Name)
+        Assert.Equal(Einstellungen.FontName.Name, nächsterStart.FontName.Name)
         Dim gelesen As New DataSetAdressen()
         gelesen.ReadXml(datei)
         Assert.Contains("Bleibt", gelesen.Tables("Adressen").Rows.Cast(Of DataRow)().Select(Function(r) r("Nachname").ToString()))
