@@ -44,10 +44,7 @@ Friend Module Programm
         Next
         MusterAnlegen(2)
         ' Der Stand-in-Server aus stubs/ als Proxy, wie http_proxy beim Programmstart laut README.
-        Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        frei.Start()
-        ServerPort = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
-        frei.Stop()
+        ServerPort = FreierPort()
         Dim server As New Thread(Sub() UpdateServer.Server.Main(New String() {ServerPort.ToString()}))
         server.IsBackground = True
         server.Start()
@@ -77,6 +74,14 @@ Friend Module Programm
             Next
         Next
     End Sub
+
+    ''' <summary>Ein Port auf 127.0.0.1, an dem gerade niemand lauscht.</summary>
+    Public Function FreierPort() As Integer
+        Dim frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        frei.Start()
+        FreierPort = CType(frei.LocalEndpoint, Net.IPEndPoint).Port
+        frei.Stop()
+    End Function
 
     Public Sub Ui(ByVal schritt As Action)
         haupt.Invoke(schritt)

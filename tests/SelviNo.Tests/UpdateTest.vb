@@ -29,10 +29,7 @@ Public Class UpdateTest
 
     <Fact>
     Public Sub OhneServerMisslingtDieUpdateprüfung()
-        Dim frei As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        frei.Start()
-        Dim niemand = CType(frei.LocalEndpoint, IPEndPoint).Port
-        frei.Stop()
+        Dim niemand = FreierPort()
         WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", niemand)
         Try
             Assert.False(Ui(Function() ModuleInit.prg.GetUpdate()))
