@@ -211,8 +211,9 @@ Partial Public Class FormMain
 
     Private Sub ToolStripComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
         ' SelectedIndexChanged also fires when the index is set from code. Only a change made
-        ' while the box has focus updates the view and redraws.
-        If ToolStripComboBox1.Focused Then
+        ' while the box has focus or its list is open (a pick with the mouse) updates the view
+        ' and redraws.
+        If ToolStripComboBox1.Focused Or ToolStripComboBox1.DroppedDown Then
             prg.Ansicht = ToolStripComboBox1.SelectedIndex
             PictureBox1.Invalidate()
             prg.createBitmaps()

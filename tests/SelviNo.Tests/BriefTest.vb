@@ -36,13 +36,16 @@ Public Class BriefTest
     <Fact>
     Public Sub AnsichtObenVergrößertDieVorschau()
         Dim ganz = Vorschau().Height
-        Ui(Sub()
-               f.ToolStripComboBox1.Focus()
-               f.ToolStripComboBox1.SelectedIndex = 1
-           End Sub)
+        ' Wie ein Mausklick in die offene Liste: die Auswahl ändert sich, solange die Liste offen ist.
+        Dim wählen = Sub(ansicht As Integer) Ui(Sub()
+                                                    f.ToolStripComboBox1.DroppedDown = True
+                                                    f.ToolStripComboBox1.SelectedIndex = ansicht
+                                                    f.ToolStripComboBox1.DroppedDown = False
+                                                End Sub)
+        wählen(1)
         Assert.Equal(1, ModuleInit.prg.Ansicht)
         Assert.True(Vorschau().Height > ganz)
-        Ui(Sub() f.ToolStripComboBox1.SelectedIndex = 0)
+        wählen(0)
         Assert.Equal(0, ModuleInit.prg.Ansicht)
         Assert.Equal(ganz, Vorschau().Height)
     End Sub
