@@ -10,6 +10,8 @@ Public Class FormDrucken
     Dim seite As Integer
     Dim textB As String
     Public Drucktext As String
+    ' The document's print controller while the preview is open.
+    Dim druckweg As Printing.PrintController
     Public TextAnrede, TextVorname, TextNachname, TextFirma, TextStraße, TextLand, TextPostleitzahl, TextOrt, TextPosition, TextPostfach, TextKategorie As String
 
     Private Sub FormDrucken_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -278,6 +280,12 @@ Public Class FormDrucken
     ''' Fills the sender fields again from FormMain each time the preview opens.
     ''' </summary>
     Private Sub PrintPreviewDialog1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPreviewDialog1.Load
+        ' On Mono a print leaves a status-dialog controller on the document, which the preview
+        ' keeps (it prints instead of showing the page), and the preview leaves its own behind (a
+        ' later print renders into the preview). So the preview starts from a plain controller,
+        ' and the print gets its own back when the preview closes.
+        druckweg = PrintDocument1.PrintController
+        PrintDocument1.PrintController = New Printing.StandardPrintController
         TextAnrede = FormMain.ComboBoxAnrede.Text
         TextVorname = FormMain.TextBoxAbsVorname.Text
         TextNachname = FormMain.TextBoxAbsName.Text
@@ -289,6 +297,10 @@ Public Class FormDrucken
         TextPosition = FormMain.TextBoxAbsPos.Text
         TextPostfach = FormMain.TextBoxAbsPostfach.Text
         TextKategorie = FormMain.ComboBoxKategorie.Text
+    End Sub
+
+    Private Sub PrintPreviewDialog1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles PrintPreviewDialog1.FormClosed
+        PrintDocument1.PrintController = druckweg
     End Sub
 
     Private Sub CheckBoxSchnittmarken_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxSchnittmarken.CheckedChanged

@@ -106,6 +106,44 @@ Public Class DruckTest
         Einstellungen.Brieftext = ""
     End Sub
 
+    <Fact>
+    Public Sub DruckenNachDerVorschauUndVorschauNachDemDrucken()
+        Einstellungen.Brieftext = "Vorschau und Druck"
+        Dim drucken = Ui(Function() FormDruckenInstanz())
+        ' Wie nach dem Programmstart; die anderen Drucktests setzen ihren eigenen Seitenzähler.
+        Ui(Sub() drucken.PrintDocument1.PrintController = New StandardPrintController())
+        Dim seiten As New List(Of Boolean)
+        Dim merken As PrintPageEventHandler = Sub(o, e) seiten.Add(drucken.PrintDocument1.PrintController.IsPreview)
+        Ui(Sub() AddHandler drucken.PrintDocument1.PrintPage, merken)
+        Dim laufend = Starte(Sub() f.ButtonVorschau.PerformClick())
+        Dim vorschau = Offen("PrintPreviewDialog")
+        WartenBis(Function() seiten.Count = 1)
+        Ui(Sub() vorschau.Close())
+        Fertig(laufend)
+        laufend = Starte(Sub() f.ButtonDrucken.PerformClick())
+        Offen("FormDrucken")
+        Ui(Sub() drucken.CheckBoxSerienbrief.Checked = False)
+        Ui(Sub() drucken.CheckBoxFilter.Checked = False)
+        Dim druck = Starte(Sub() drucken.ButtonDrucken.PerformClick())
+        Dim druckdialog = Offen("DialogForm")
+        Threading.Thread.Sleep(500)
+        Klicke(druckdialog, "OK")
+        Fertig(druck)
+        Fertig(laufend)
+        laufend = Starte(Sub() f.ButtonDrucken.PerformClick())
+        Offen("FormDrucken")
+        Dim wieder = Starte(Sub() drucken.ButtonVorschau.PerformClick())
+        vorschau = Offen("PrintPreviewDialog")
+        Warten(Function() If(seiten.Count = 3, "", Nothing))
+        Ui(Sub() vorschau.Close())
+        Fertig(wieder)
+        Klicke(Offen("FormDrucken"), "Abbruch")
+        Fertig(laufend)
+        Ui(Sub() RemoveHandler drucken.PrintDocument1.PrintPage, merken)
+        Assert.Equal({True, False, True}, seiten)
+        Einstellungen.Brieftext = ""
+    End Sub
+
     Private Function FormDruckenInstanz() As FormDrucken
         Return SelviNo.My.MyProject.Forms.FormDrucken
     End Function
