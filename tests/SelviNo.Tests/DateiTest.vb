@@ -45,8 +45,11 @@ Public Class DateiTest
             Assert.Equal("Sehr geehrte Damen und Herren", Einstellungen.Brieftext)
             Assert.Equal("Sehr geehrte Damen und Herren", Ui(Function() f.TextBoxBrief.Text))
             Assert.Equal("Angebot", Einstellungen.Betreff)
+            Assert.Equal("Empfänger AG", Ui(Function() f.TextBoxAbsFirma.Text))
+            Assert.Equal("Angebot", Ui(Function() f.TextBoxBetreff.Text))
         End If
         Assert.Equal("Absender KG", Einstellungen.Firma)
+        Assert.Equal("Absender KG", Ui(Function() f.TextBoxFirma.Text))
         Assert.Equal("DejaVu Sans", Einstellungen.Font.Name)
         Assert.Equal(21.0F, Einstellungen.Font.Size)
         Assert.True(Einstellungen.Font.Bold)
