@@ -9,11 +9,22 @@ Public Class AbschlussTest
     Private ReadOnly f As FormMain = Hauptform()
 
     <Fact>
-    Public Sub HomepageUndSupportBleibenStillHilfeGehtAnDenHilfeViewer()
-        Ui(Sub()
-               f.HomepageToolStripMenuItem.PerformClick()
-               f.SupportanfrageToolStripMenuItem.PerformClick()
-           End Sub)
+    Public Sub HomepageUndSupportGehenAnDenBrowserHilfeAnDenHilfeViewer()
+        ' xdg-open reicht Adressen ohne Desktop an BROWSER weiter; das Skript schreibt sie auf.
+        Dim empfangen = IO.Path.GetTempFileName()
+        Dim skript = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(skript, "echo ""$1"" >> " & empfangen & vbLf)
+        Environment.SetEnvironmentVariable("BROWSER", "sh " & skript)
+        Try
+            Ui(Sub()
+                   f.HomepageToolStripMenuItem.PerformClick()
+                   f.SupportanfrageToolStripMenuItem.PerformClick()
+               End Sub)
+            Warten(Function() If(IO.File.ReadAllLines(empfangen).Length = 2, CObj(True), Nothing))
+        Finally
+            Environment.SetEnvironmentVariable("BROWSER", Nothing)
+        End Try
+        Assert.Equal({"http://www.vendor.example", "mailto:support@briefmuster.example"}, IO.File.ReadAllLines(empfangen).OrderBy(Function(z) z))
         Assert.Equal({"FormMain"}, Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).Select(Function(x) x.GetType().Name).ToArray()))
         ' Mono reicht die Hilfedatei an MONO_HELP_VIEWER weiter; hier legt "touch" sie als Zeichen an.
         Dim hilfe = IO.Path.Combine(Environment.CurrentDirectory, "hilfe.chm")

@@ -89,13 +89,11 @@ Public Class UpdateTest
         Dim video = IO.Path.Combine(Programmordner, "SYDENOR-Fixbrief.wmv")
         Dim laufend = Starte(Sub() f.ToolStripMenuItemLernvideo.PerformClick())
         Antworte("Yes")
-        ' Monos Process.Start öffnet hier keine Dokumente; der Fehlerweg des Programms zeigt das an
-        ' und entfernt die Datei wieder. Bis dahin liegt das geladene Video im Programmordner.
-        Dim meldung = Offen("MessageBoxForm")
-        Assert.Equal("Platzhalter fuer das Lernvideo" & vbLf, IO.File.ReadAllText(video))
-        Klicke(meldung, "OK")
+        ' Das Video geht an xdg-open; ohne Fehlermeldung bleibt es im Programmordner.
         Fertig(laufend)
-        Assert.False(IO.File.Exists(video))
+        Assert.Equal({"FormMain"}, Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).Select(Function(x) x.GetType().Name).ToArray()))
+        Assert.Equal("Platzhalter fuer das Lernvideo" & vbLf, IO.File.ReadAllText(video))
+        IO.File.Delete(video)
     End Sub
 
 End Class
