@@ -17,22 +17,28 @@ Public Class DruckTest
     End Class
 
     ''' <summary>Öffnet FormDrucken wie ButtonDrucken, stellt es ein und druckt über den Druckdialog.</summary>
-    Private Function Drucken(ByVal einstellen As Action(Of FormDrucken), ByVal texte As List(Of String)) As Integer
-        Dim zähler As New Seitenzähler()
+    Private Sub DruckenÜberDenDialog(ByVal einstellen As Action(Of FormDrucken))
         Dim laufend = Starte(Sub() f.ButtonDrucken.PerformClick())
         Dim dialog = CType(Offen("FormDrucken"), FormDrucken)
-        Dim merken As PrintPageEventHandler = Sub(o, e) texte.Add(dialog.Drucktext)
-        Ui(Sub()
-               dialog.PrintDocument1.PrintController = zähler
-               AddHandler dialog.PrintDocument1.PrintPage, merken
-               einstellen(dialog)
-           End Sub)
+        Ui(Sub() einstellen(dialog))
         Dim druck = Starte(Sub() dialog.ButtonDrucken.PerformClick())
         Dim druckdialog = Offen("DialogForm")
         Threading.Thread.Sleep(500)
         Klicke(druckdialog, "OK")
         Fertig(druck)
         Fertig(laufend)
+    End Sub
+
+    ''' <summary>Druckt über den Druckdialog und zählt die Seiten mit einem eigenen PrintController.</summary>
+    Private Function Drucken(ByVal einstellen As Action(Of FormDrucken), ByVal texte As List(Of String)) As Integer
+        Dim zähler As New Seitenzähler()
+        Dim dialog = Ui(Function() FormDruckenInstanz())
+        Dim merken As PrintPageEventHandler = Sub(o, e) texte.Add(dialog.Drucktext)
+        DruckenÜberDenDialog(Sub(d)
+                                 d.PrintDocument1.PrintController = zähler
+                                 AddHandler d.PrintDocument1.PrintPage, merken
+                                 einstellen(d)
+                             End Sub)
         Ui(Sub() RemoveHandler dialog.PrintDocument1.PrintPage, merken)
         Return zähler.Seiten
     End Function
@@ -120,16 +126,10 @@ Public Class DruckTest
         WartenBis(Function() seiten.Count = 1)
         Ui(Sub() vorschau.Close())
         Fertig(laufend)
-        laufend = Starte(Sub() f.ButtonDrucken.PerformClick())
-        Offen("FormDrucken")
-        Ui(Sub() drucken.CheckBoxSerienbrief.Checked = False)
-        Ui(Sub() drucken.CheckBoxFilter.Checked = False)
-        Dim druck = Starte(Sub() drucken.ButtonDrucken.PerformClick())
-        Dim druckdialog = Offen("DialogForm")
-        Threading.Thread.Sleep(500)
-        Klicke(druckdialog, "OK")
-        Fertig(druck)
-        Fertig(laufend)
+        DruckenÜberDenDialog(Sub(d)
+                                 d.CheckBoxSerienbrief.Checked = False
+                                 d.CheckBoxFilter.Checked = False
+                             End Sub)
         laufend = Starte(Sub() f.ButtonDrucken.PerformClick())
         Offen("FormDrucken")
         Dim wieder = Starte(Sub() drucken.ButtonVorschau.PerformClick())
