@@ -8,7 +8,7 @@ Friend Class Process
 
     Public Shared Function Start(ByVal fileName As String) As Global.System.Diagnostics.Process
         If IO.File.Exists(fileName) Then
-            fileName = IO.Path.GetFullPath(fileName.Replace("\"c, IO.Path.DirectorySeparatorChar))
+            fileName = fileName.Replace("\"c, IO.Path.DirectorySeparatorChar)
         ElseIf Not fileName.Contains(":") Then
             fileName = "http://" & fileName
         End If
