@@ -55,9 +55,9 @@ Public Class FormInfo
     Private Sub ButtonUpdate_Click(sender As Object, e As EventArgs) Handles ButtonUpdate.Click
         Try
             If prg.vollversion Then
-                System.Diagnostics.Process.Start(prg.VersionAktuellLink)
+                Process.Start(prg.VersionAktuellLink)
             Else
-                System.Diagnostics.Process.Start(prg.VersionUpgradeLink)
+                Process.Start(prg.VersionUpgradeLink)
             End If
 
         Catch ex As Exception
@@ -67,7 +67,7 @@ Public Class FormInfo
 
     Private Sub ButtonUpgrade_Click(sender As Object, e As EventArgs) Handles ButtonUpgrade.Click
         Try
-            System.Diagnostics.Process.Start(prg.VersionUpgradeLink)
+            Process.Start(prg.VersionUpgradeLink)
 
         Catch ex As Exception
             MessageBox.Show("Fehler beim Upgradedownload: " & ex.Message)
@@ -76,7 +76,7 @@ Public Class FormInfo
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Try
-            System.Diagnostics.Process.Start("http://www.sf-software.example")
+            Process.Start("http://www.sf-software.example")
         Catch ex As Exception
 
         End Try

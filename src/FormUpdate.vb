@@ -41,7 +41,7 @@ Public Class FormUpdate
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Try
-            System.Diagnostics.Process.Start("http://www.vendor.example")
+            Process.Start("http://www.vendor.example")
         Catch ex As Exception
 
         End Try
@@ -49,7 +49,7 @@ Public Class FormUpdate
 
     Private Sub ButtonUpgrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUpgrade.Click
         Try
-            System.Diagnostics.Process.Start(prg.VersionUpgradeLink)
+            Process.Start(prg.VersionUpgradeLink)
         Catch ex As Exception
             MessageBox.Show("Fehler beim Upgradedownload: " & ex.Message)
         End Try
@@ -58,11 +58,11 @@ Public Class FormUpdate
     Private Sub ButtonUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUpdate.Click
         Try
             If prg.vollversion = True Then
-                System.Diagnostics.Process.Start(prg.VersionAktuellLink)
+                Process.Start(prg.VersionAktuellLink)
             Else
                 ' Trial users are compared against the upgrade version on load, so they get the
                 ' upgrade link.
-                System.Diagnostics.Process.Start(prg.VersionUpgradeLink)
+                Process.Start(prg.VersionUpgradeLink)
             End If
         Catch ex As Exception
             MessageBox.Show("Fehler beim Updatedownload: " & ex.Message)

@@ -16,7 +16,7 @@ Public Class FrmMeinung
     Private Sub ButtonMeinung_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonMeinung.Click
         Try
             ' If the browser cannot be started, the error is ignored and the dialog still closes.
-            System.Diagnostics.Process.Start("http://www.feedback-portal.example/meinung.aspx?programm=" & My.Settings.Programmname & "  V " & My.Settings.Programmversion)
+            Process.Start("http://www.feedback-portal.example/meinung.aspx?programm=" & My.Settings.Programmname & "  V " & My.Settings.Programmversion)
         Catch
         End Try
         Me.Close()

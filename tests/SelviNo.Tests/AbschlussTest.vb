@@ -20,11 +20,18 @@ Public Class AbschlussTest
                    f.HomepageToolStripMenuItem.PerformClick()
                    f.SupportanfrageToolStripMenuItem.PerformClick()
                End Sub)
-            Warten(Function() If(IO.File.ReadAllLines(empfangen).Length = 2, CObj(True), Nothing))
+            ' Das Update-Angebot wie nach der Updateprüfung gegen den Stand-in-Server; der Shareware gibt es das Upgrade.
+            ' Eine Fehlermeldung hielte den Klick auf.
+            Dim laufend = Starte(Sub() f.NachUpdatesSuchenToolStripMenuItem.PerformClick())
+            Dim update = CType(Offen("FormUpdate"), FormUpdate)
+            Fertig(Starte(Sub() update.ButtonUpdate.PerformClick()))
+            Warten(Function() If(IO.File.ReadAllLines(empfangen).Length = 3, CObj(True), Nothing))
+            Klicke(update, "Weiter")
+            Fertig(laufend)
         Finally
             Environment.SetEnvironmentVariable("BROWSER", Nothing)
         End Try
-        Assert.Equal({"http://www.vendor.example", "mailto:support@briefmuster.example"}, IO.File.ReadAllLines(empfangen).OrderBy(Function(z) z))
+        Assert.Equal({"http://updates.example/download/SYDENOR-Fixbrief5.exe", "http://www.vendor.example", "mailto:support@briefmuster.example"}, IO.File.ReadAllLines(empfangen).OrderBy(Function(z) z))
         Assert.Equal({"FormMain"}, Ui(Function() Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible).Select(Function(x) x.GetType().Name).ToArray()))
         ' Mono reicht die Hilfedatei an MONO_HELP_VIEWER weiter; hier legt "touch" sie als Zeichen an.
         Dim hilfe = IO.Path.Combine(Environment.CurrentDirectory, "hilfe.chm")
