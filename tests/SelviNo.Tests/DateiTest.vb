@@ -66,30 +66,27 @@ Public Class DateiTest
 
     <Fact>
     Public Sub BriefKommtSoZurückWieErGespeichertWurde()
-        Dim datei = NeueDatei(".Fixbrief")
-        Ui(Sub() Gestalten())
-        Dim laufend = Starte(Sub() f.SpeichernToolStripMenuItem.PerformClick())
-        DateiWählen(datei)
-        Fertig(laufend)
-        Ui(Sub() Verändern())
-        laufend = Starte(Sub() f.ButtonLaden.PerformClick())
-        DateiWählen(datei)
-        Fertig(laufend)
+        Rundreise(".Fixbrief", Sub() f.SpeichernToolStripMenuItem.PerformClick(), Sub() f.ButtonLaden.PerformClick())
         Prüfen(True)
     End Sub
 
     <Fact>
     Public Sub DesignKommtSoZurückWieEsGespeichertWurde()
-        Dim datei = NeueDatei(".sfdesign")
+        Rundreise(".sfdesign", Sub() f.DesignSpeichernToolStripMenuItem.PerformClick(), Sub() f.DesignLadenToolStripMenuItem.PerformClick())
+        Prüfen(False)
+    End Sub
+
+    ''' <summary>Gestaltet, speichert über den Dateidialog, verändert und lädt die Datei wieder.</summary>
+    Private Sub Rundreise(ByVal endung As String, ByVal speichern As Action, ByVal laden As Action)
+        Dim datei = NeueDatei(endung)
         Ui(Sub() Gestalten())
-        Dim laufend = Starte(Sub() f.DesignSpeichernToolStripMenuItem.PerformClick())
+        Dim laufend = Starte(speichern)
         DateiWählen(datei)
         Fertig(laufend)
         Ui(Sub() Verändern())
-        laufend = Starte(Sub() f.DesignLadenToolStripMenuItem.PerformClick())
+        laufend = Starte(laden)
         DateiWählen(datei)
         Fertig(laufend)
-        Prüfen(False)
     End Sub
 
 End Class
