@@ -24,7 +24,7 @@ Public Class ClassSettings
             End If
 
             ' The folder must exist first because FileStream does not create missing folders.
-            Dim strm As System.IO.FileStream = New System.IO.FileStream(f, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+            Using strm As System.IO.FileStream = New System.IO.FileStream(f, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
             Dim writer As System.IO.BinaryWriter = New System.IO.BinaryWriter(strm)
             ' This field order must match the reads in load: three strings, the Int32 count, the
             ' version, then three pictures.
@@ -77,7 +77,7 @@ Public Class ClassSettings
                 Dim nullwert As Integer = 0
                 writer.Write(nullwert)
             End If
-            strm.Close()
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message & vbNewLine & "Sie benötigen Administrationsrechte!")
@@ -91,7 +91,7 @@ Public Class ClassSettings
                 Left(My.Settings.Programmversion, InStr(My.Settings.Programmversion, ".") - 1) & "\config.ini"
             If System.IO.File.Exists(f) Then
 
-                Dim strm As System.IO.FileStream = New System.IO.FileStream(f, IO.FileMode.Open, IO.FileAccess.Read)
+                Using strm As System.IO.FileStream = New System.IO.FileStream(f, IO.FileMode.Open, IO.FileAccess.Read)
                 Dim reader As System.IO.BinaryReader = New System.IO.BinaryReader(strm)
                 Rechnungsnummer = reader.ReadString()
                 Key = reader.ReadString()
@@ -136,7 +136,7 @@ Public Class ClassSettings
                     End If
                 Catch ex As Exception
                 End Try
-                strm.Close()
+                End Using
             Else
             End If
         Catch ex As Exception
