@@ -19,7 +19,6 @@ Public Class FormAdressen
         ' Empty database fields are displayed with the cell style's NullValue.
         If IsDBNull(e.Value) Then
             e.Value = e.CellStyle.NullValue
-            DataGridView1.SelectedCells(0).Value = e.CellStyle.NullValue
             e.FormattingApplied = True
         End If
 
@@ -32,17 +31,17 @@ Public Class FormAdressen
         ' Cell indices follow the column order in the designer's AddRange, Anrede at 0 through
         ' Kategorie at 10; reordering or inserting columns there changes which field lands in
         ' which box.
-        FormMain.TextBoxAbsFirma.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(1).Value
-        FormMain.TextBoxAbsVorname.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(2).Value
-        FormMain.TextBoxAbsName.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(3).Value
-        FormMain.TextBoxAbsPos.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(4).Value
-        FormMain.TextBoxAbsPostfach.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(5).Value
-        FormMain.TextBoxAbsStraße.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(6).Value
-        FormMain.TextBoxAbsLand.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(7).Value
-        FormMain.TextBoxAbsPLZ.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(8).Value
-        FormMain.TextBoxAbsOrt.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(9).Value
-        FormMain.ComboBoxAnrede.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(0).Value
-        FormMain.ComboBoxKategorie.Text = Me.DataGridView1.Rows(e.RowIndex).Cells(10).Value
+        FormMain.TextBoxAbsFirma.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(1).Value)
+        FormMain.TextBoxAbsVorname.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(2).Value)
+        FormMain.TextBoxAbsName.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(3).Value)
+        FormMain.TextBoxAbsPos.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(4).Value)
+        FormMain.TextBoxAbsPostfach.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(5).Value)
+        FormMain.TextBoxAbsStraße.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(6).Value)
+        FormMain.TextBoxAbsLand.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(7).Value)
+        FormMain.TextBoxAbsPLZ.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(8).Value)
+        FormMain.TextBoxAbsOrt.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(9).Value)
+        FormMain.ComboBoxAnrede.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(0).Value)
+        FormMain.ComboBoxKategorie.Text = Convert.ToString(Me.DataGridView1.Rows(e.RowIndex).Cells(10).Value)
         Me.Close()
     End Sub
 
