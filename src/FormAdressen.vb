@@ -18,7 +18,6 @@ Public Class FormAdressen
         ' DBNull cells are shown as the style's null value.
         If IsDBNull(e.Value) Then
             e.Value = e.CellStyle.NullValue
-            DataGridView1.SelectedCells.Item(0).Value = e.CellStyle.NullValue
             e.FormattingApplied = True
         End If
     End Sub
@@ -31,17 +30,17 @@ Public Class FormAdressen
 
         ' Cell indices follow the column order set in the designer: 0 Anrede, 1 Firma through 9
         ' Ort, 10 Kategorie. Reordering the columns changes which field lands in which box.
-        FormMain.TextBoxAbsFirma.Text = DataGridView1.Rows(e.RowIndex).Cells(1).Value
-        FormMain.TextBoxAbsVorname.Text = DataGridView1.Rows(e.RowIndex).Cells(2).Value
-        FormMain.TextBoxAbsName.Text = DataGridView1.Rows(e.RowIndex).Cells(3).Value
-        FormMain.TextBoxAbsPos.Text = DataGridView1.Rows(e.RowIndex).Cells(4).Value
-        FormMain.TextBoxAbsPostfach.Text = DataGridView1.Rows(e.RowIndex).Cells(5).Value
-        FormMain.TextBoxAbsStraße.Text = DataGridView1.Rows(e.RowIndex).Cells(6).Value
-        FormMain.TextBoxAbsLand.Text = DataGridView1.Rows(e.RowIndex).Cells(7).Value
-        FormMain.TextBoxAbsPLZ.Text = DataGridView1.Rows(e.RowIndex).Cells(8).Value
-        FormMain.TextBoxAbsOrt.Text = DataGridView1.Rows(e.RowIndex).Cells(9).Value
-        FormMain.ComboBoxAnrede.Text = DataGridView1.Rows(e.RowIndex).Cells(0).Value
-        FormMain.ComboBoxKategorie.Text = DataGridView1.Rows(e.RowIndex).Cells(10).Value
+        FormMain.TextBoxAbsFirma.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(1).Value)
+        FormMain.TextBoxAbsVorname.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(2).Value)
+        FormMain.TextBoxAbsName.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(3).Value)
+        FormMain.TextBoxAbsPos.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(4).Value)
+        FormMain.TextBoxAbsPostfach.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(5).Value)
+        FormMain.TextBoxAbsStraße.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(6).Value)
+        FormMain.TextBoxAbsLand.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(7).Value)
+        FormMain.TextBoxAbsPLZ.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(8).Value)
+        FormMain.TextBoxAbsOrt.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(9).Value)
+        FormMain.ComboBoxAnrede.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(0).Value)
+        FormMain.ComboBoxKategorie.Text = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells(10).Value)
         Me.Close()
 
     End Sub

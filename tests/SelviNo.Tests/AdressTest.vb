@@ -78,6 +78,19 @@ Public Class AdressTest
         Assert.Equal("Neu GmbH", f.DataSetAdressen.Tables("Adressen").Rows(0)("Firma"))
         Assert.Equal("Neu GmbH", Einstellungen.AdrFirma)
         Assert.Equal("Krause", Einstellungen.AdrName)
+
+        ' Eine Zeile mit leeren Feldern (DBNull): ein Doppelklick übernimmt sie.
+        Ui(Sub()
+               Dim zeile = f.DataSetAdressen.Tables("Adressen").NewRow()
+               zeile("Nachname") = "Ohne"
+               f.DataSetAdressen.Tables("Adressen").Rows.Add(zeile)
+           End Sub)
+        laufend = Starte(Sub() f.BearbeitenToolStripMenuItem.PerformClick())
+        dialog = CType(Offen("FormAdressen"), FormAdressen)
+        Auslösen(dialog.DataGridView1, "OnCellMouseDoubleClick", New DataGridViewCellMouseEventArgs(1, 1, 5, 5, Maus(5, 5)))
+        Fertig(laufend)
+        Assert.Equal("Ohne", Einstellungen.AdrName)
+        Assert.Equal("", Einstellungen.AdrFirma)
     End Sub
 
     <Fact>
