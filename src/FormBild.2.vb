@@ -1,21 +1,21 @@
 Public Class FormBild
     Private Sub ButtonDurchsuchen_Click(sender As System.Object, e As System.EventArgs) Handles ButtonDurchsuchen.Click
         If (OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            My.Settings.Bildpfad = OpenFileDialog1.FileName
-
             Try
-                ' If loading fails, the previous image stays, though Bildpfad already holds the
-                ' new path.
-                prg.Bild = Image.FromFile(My.Settings.Bildpfad)
+                ' If loading fails, the previous image and path stay and the user is told.
+                prg.Bild = Image.FromFile(OpenFileDialog1.FileName)
+                My.Settings.Bildpfad = OpenFileDialog1.FileName
                 PictureBoxVorschau.BackgroundImage = prg.Bild
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
 
         End If
-        ' Reached even when the file dialog is cancelled; only the width is saved before the
-        ' redraw, not left and top.
+        ' Reached even when the file dialog is cancelled; width, left and top are saved before the
+        ' redraw.
         My.Settings.Bildgröße = NumericUpDownGröße.Value
+        My.Settings.BildPositionLeft = NumericUpDownPosLeft.Value
+        My.Settings.BildPositionTop = NumericUpDownPosTop.Value
 
         prg.createVisitenkarte()
     End Sub
