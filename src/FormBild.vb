@@ -3,19 +3,24 @@ Public Class FormBild
     Private Sub ButtonDurchsuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDurchsuchen.Click
         Dim proceed As Boolean = Me.OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK
         If proceed Then
-            My.Settings.Bildpfad = Me.OpenFileDialog1.FileName
-
             Try
-                ' A load failure is swallowed, and Bildpfad then already holds the new path while
-                ' the old picture stays.
-                prg.Bild = Image.FromFile(My.Settings.Bildpfad)
+                ' Bildpfad is only stored once the new picture has loaded; on failure the old
+                ' picture and path stay.
+                Dim neuesBild As Image = Image.FromFile(Me.OpenFileDialog1.FileName)
+                Dim altesBild As Image = prg.Bild
+                My.Settings.Bildpfad = Me.OpenFileDialog1.FileName
+                prg.Bild = neuesBild
                 Me.PictureBoxVorschau.BackgroundImage = prg.Bild
+                If altesBild IsNot Nothing Then altesBild.Dispose()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
 
         End If
-        ' This runs even after Cancel, so the width is saved and the card redrawn either way.
+        ' This runs even after Cancel, so width, left and top are saved and the card redrawn either way.
         My.Settings.Bildgröße = Me.NumericUpDownGröße.Value
+        My.Settings.BildPositionLeft = Me.NumericUpDownPosLeft.Value
+        My.Settings.BildPositionTop = Me.NumericUpDownPosTop.Value
         prg.createVisitenkarte()
     End Sub
 
@@ -49,8 +54,10 @@ Public Class FormBild
 
     Private Sub ButtonLöschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLöschen.Click
         Try
+            Dim altesBild As Image = prg.Bild
             prg.Bild = Nothing
             Me.PictureBoxVorschau.BackgroundImage = Nothing
+            If altesBild IsNot Nothing Then altesBild.Dispose()
         Catch ex As Exception
         End Try
     End Sub
