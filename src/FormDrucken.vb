@@ -62,21 +62,21 @@ Public Class FormDrucken
                 ' Each address row, or each row with a matching category, becomes its own print
                 ' job. The row values overwrite the sender fields that setParameter filled.
                 For Each ZeileX As DataRow In FormMain.DataSetAdressen.Tables("Adressen").Rows
-                    TextAnrede = ZeileX.Item("Anrede")
-                    TextVorname = ZeileX.Item("Vorname")
-                    TextNachname = ZeileX.Item("Nachname")
-                    TextFirma = ZeileX.Item("Firma")
-                    TextStraße = ZeileX.Item("Straße")
-                    TextPostleitzahl = ZeileX.Item("Postleitzahl")
-                    TextOrt = ZeileX.Item("Ort")
-                    TextLand = ZeileX.Item("Land")
-                    TextPosition = ZeileX.Item("Position")
-                    TextPostfach = ZeileX.Item("Postfach")
-                    TextKategorie = ZeileX.Item("Kategorie")
+                    TextAnrede = Convert.ToString(ZeileX.Item("Anrede"))
+                    TextVorname = Convert.ToString(ZeileX.Item("Vorname"))
+                    TextNachname = Convert.ToString(ZeileX.Item("Nachname"))
+                    TextFirma = Convert.ToString(ZeileX.Item("Firma"))
+                    TextStraße = Convert.ToString(ZeileX.Item("Straße"))
+                    TextPostleitzahl = Convert.ToString(ZeileX.Item("Postleitzahl"))
+                    TextOrt = Convert.ToString(ZeileX.Item("Ort"))
+                    TextLand = Convert.ToString(ZeileX.Item("Land"))
+                    TextPosition = Convert.ToString(ZeileX.Item("Position"))
+                    TextPostfach = Convert.ToString(ZeileX.Item("Postfach"))
+                    TextKategorie = Convert.ToString(ZeileX.Item("Kategorie"))
                     If CheckBoxFilter.Checked Then
                         ' Exact string comparison with the text box; an empty box matches only an
                         ' empty category.
-                        If ZeileX.Item("Kategorie") = TextBoxKategorie.Text Then
+                        If Convert.ToString(ZeileX.Item("Kategorie")) = TextBoxKategorie.Text Then
                             PrintDocument1.Print()
                         End If
                     Else
@@ -139,7 +139,7 @@ Public Class FormDrucken
             ' HardMarginX and HardMarginY are in hundredths of an inch while the page unit is
             ' millimetres. The user offset is added in millimetres, so DruckAusgleichX = 2.5 moves
             ' the output 2.5 mm right.
-            e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX / 2.56, -e.PageSettings.HardMarginY / 2.56)
+            e.Graphics.TranslateTransform(-e.PageSettings.HardMarginX * 0.254F, -e.PageSettings.HardMarginY * 0.254F)
             e.Graphics.TranslateTransform(My.Settings.DruckAusgleichX, My.Settings.DruckAusgleichY)
         End If
 
@@ -270,10 +270,10 @@ Public Class FormDrucken
             e.Graphics.RotateTransform(-45)
         End If
 
-        ' Both flags are cleared after every page, so prg.vorschau must be set again before each
-        ' print or preview run.
+        ' prg.drucken is cleared after every page and prg.vorschau after the last page, so
+        ' prg.vorschau must be set again before each print or preview run.
         prg.drucken = False
-        prg.vorschau = False
+        If Not e.HasMorePages Then prg.vorschau = False
     End Sub
 
     ''' <summary>

@@ -85,6 +85,12 @@ Public Class DruckTest
                                     d.CheckBoxSerienbrief.Checked = True
                                 End Sub, alle))
         Assert.Equal({"Hallo Kunde Eins (Kunde)", "Hallo Privat Zwei (Privat)", "Hallo Kunde Drei (Kunde)"}, alle)
+        ' Eine Adresse mit leeren Feldern (DBNull), etwa in FormAdressen angelegt, hat keine Kategorie.
+        Ui(Sub()
+               Dim zeile = f.DataSetAdressen.Tables("Adressen").NewRow()
+               zeile("Nachname") = "Ohne Felder"
+               f.DataSetAdressen.Tables("Adressen").Rows.Add(zeile)
+           End Sub)
         Dim kunden As New List(Of String)
         Assert.Equal(2, Drucken(Sub(d)
                                     d.CheckBoxSerienbrief.Checked = False
