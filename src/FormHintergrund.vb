@@ -143,13 +143,29 @@ Public Class FormHintergrund
     Private Sub ButtonDurchsuchen_Click(sender As System.Object, e As System.EventArgs) Handles ButtonDurchsuchen.Click
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If auswahl = "Hintergrund" Then
-                My.Settings.HintergrundFile = OpenFileDialog1.FileName
                 ' Image.FromFile throws if the chosen file is not a readable image.
-                prg.bildHintergrund = Image.FromFile(My.Settings.HintergrundFile)
+                Dim bild As Image
+                Try
+                    bild = Image.FromFile(OpenFileDialog1.FileName)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                    Exit Sub
+                End Try
+                If prg.bildHintergrund IsNot Nothing Then prg.bildHintergrund.Dispose()
+                prg.bildHintergrund = bild
+                My.Settings.HintergrundFile = OpenFileDialog1.FileName
                 'Muster
             ElseIf auswahl = "Muster" Then
+                Dim bild As Image
+                Try
+                    bild = Image.FromFile(OpenFileDialog1.FileName)
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                    Exit Sub
+                End Try
+                If prg.bildMuster IsNot Nothing Then prg.bildMuster.Dispose()
+                prg.bildMuster = bild
                 My.Settings.MusterFile = OpenFileDialog1.FileName
-                prg.bildMuster = Image.FromFile(My.Settings.MusterFile)
             End If
             TextBoxFile.Text = OpenFileDialog1.FileName
             ' This selects the image option. If it is already selected, no CheckedChanged fires,
