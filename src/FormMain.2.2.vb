@@ -151,7 +151,7 @@ Partial Public Class FormMain
                 ' Fields carry no names or tags, so the order of these writes is the file layout:
                 ' moving, adding or removing one write shifts every later field for any code that
                 ' reads the file back.
-                Dim myFs As IO.FileStream = New IO.FileStream(swd.FileName, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+                Using myFs As IO.FileStream = New IO.FileStream(swd.FileName, IO.FileMode.Create, IO.FileAccess.Write)
                 Dim bw As New IO.BinaryWriter(myFs)
                 ' BinaryWriter writes each string with a length prefix, so no separator is needed
                 ' between text fields.
@@ -365,6 +365,7 @@ Partial Public Class FormMain
                     bw.Write(x)
                 End If
                 myFs.Close()
+                End Using
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
