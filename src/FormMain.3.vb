@@ -31,11 +31,11 @@ Partial Public Class FormMain
             ' file then fails.
             My.Settings.Verzeichnis = System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName)
 
-            Dim FileStrom As FileStream
+            Dim FileStrom As FileStream = Nothing
             Dim BinariesSchreiben As BinaryWriter
 
             Try
-                FileStrom = New FileStream(SaveFileDialog1.FileName, FileMode.OpenOrCreate, FileAccess.Write)
+                FileStrom = New FileStream(SaveFileDialog1.FileName, FileMode.Create, FileAccess.Write)
                 BinariesSchreiben = New BinaryWriter(FileStrom)
                 ' The order and type of every Write below is the file layout. A reader has to read
                 ' the same fields in the same order with matching Read calls. New fields go after
@@ -331,6 +331,10 @@ Partial Public Class FormMain
                 ' Any exception during writing is only shown as its message. The method then
                 ' returns without retrying.
                 MessageBox.Show(ex.Message)
+            Finally
+                If FileStrom IsNot Nothing Then
+                    FileStrom.Close()
+                End If
             End Try
         End If
 
