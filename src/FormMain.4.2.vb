@@ -302,10 +302,11 @@ Partial Public Class FormMain
         dlg.FileName = IO.Path.GetFileName(My.Settings.DateiAdressen)
         If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
-                ' Existing rows are cleared before reading, so a loaded file replaces the address
-                ' list rather than adding to it. If reading then fails, the old rows are already
-                ' gone and DateiAdressen still names the previous file.
-                DataSetAdressen.Tables("Adressen").Rows.Clear()
+                ' The file is read into an empty copy of the data set first. Existing rows are
+                ' cleared only after reading succeeded, so a loaded file replaces the address
+                ' list rather than adding to it. If reading fails, the old rows stay and
+                ' DateiAdressen still names the previous file.
+                Dim gelesen As DataSet = DataSetAdressen.Clone()
                 Dim leseEinstellungen As New System.Xml.XmlReaderSettings
                 ' With DTD processing prohibited, a file containing a DOCTYPE makes the reader
                 ' throw. The exception lands in the Catch below and is shown as a message.
@@ -314,8 +315,10 @@ Partial Public Class FormMain
                 ' refers to.
                 leseEinstellungen.XmlResolver = Nothing
                 Using leser As System.Xml.XmlReader = System.Xml.XmlReader.Create(dlg.FileName, leseEinstellungen)
-                    DataSetAdressen.ReadXml(leser)
+                    gelesen.ReadXml(leser)
                 End Using
+                DataSetAdressen.Tables("Adressen").Rows.Clear()
+                DataSetAdressen.Merge(gelesen)
                 ' The path is remembered only after ReadXml returned without an exception.
                 My.Settings.DateiAdressen = dlg.FileName
             Catch ex As Exception
