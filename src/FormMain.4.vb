@@ -14,13 +14,15 @@ Partial Public Class FormMain
         ofd.Filter = ("Briefdatei *.Fixbrief|*.Fixbrief")
         If System.IO.Directory.Exists(My.Settings.Verzeichnis) Then ofd.InitialDirectory = My.Settings.Verzeichnis
         If ofd.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Dim stream As FileStream = Nothing
             Try
                 ' The images are cleared before reading, so a failed or image-less file never
                 ' leaves the previous design's pictures on screen.
+                If prg.Bild IsNot Nothing Then prg.Bild.Dispose()
                 prg.Bild = Nothing
                 prg.bildHintergrund = Nothing
                 prg.bildMuster = Nothing
-                Dim stream As New FileStream(ofd.FileName, FileMode.Open, FileAccess.Read)
+                stream = New FileStream(ofd.FileName, FileMode.Open, FileAccess.Read)
                 Dim br As New BinaryReader(stream)
 
                 My.Settings.AdrFirma = br.ReadString
@@ -360,8 +362,7 @@ Partial Public Class FormMain
                 If BildZukunftKennzeichen = "Res" Then
                     If Not (My.Settings.Bildpfad = "") Then
                         If File.Exists(My.Settings.Bildpfad) Then
-                            ' Image.FromFile keeps the file locked while the image is in use.
-                            prg.Bild = Image.FromFile(My.Settings.Bildpfad)
+                            prg.Bild = Image.FromStream(New MemoryStream(File.ReadAllBytes(My.Settings.Bildpfad)))
                         End If
                     End If
                 End If
@@ -372,6 +373,7 @@ Partial Public Class FormMain
                 TrackBarHelligkeit.Value = My.Settings.MusterHelligkeit * 10
                 TrackBarTransparenz.Value = My.Settings.MusterTransparenz
             Catch ex As Exception
+                If stream IsNot Nothing Then stream.Close()
                 MessageBox.Show(ex.Message)
             End Try
 
