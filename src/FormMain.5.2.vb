@@ -26,8 +26,9 @@ Partial Public Class FormMain
         ' its own default.
         If System.IO.Directory.Exists(My.Settings.Verzeichnis) = True Then X.InitialDirectory = My.Settings.Verzeichnis
         If X.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            Dim B As FileStream = Nothing
             Try
-                Dim B As New FileStream(X.FileName, FileMode.Open, FileAccess.Read)
+                B = New FileStream(X.FileName, FileMode.Open, FileAccess.Read)
                 Dim R As New BinaryReader(B)
 
                 Dim int As Integer
@@ -482,6 +483,8 @@ Partial Public Class FormMain
                 TrackBarTransparenz.Value = My.Settings.MusterTransparenz
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                If B IsNot Nothing Then B.Close()
             End Try
 
             ' This runs after both a full and a partial load, so the form always shows whatever is
