@@ -32,7 +32,7 @@ Partial Public Class FormMain
         If dlg.ShowDialog() = DialogResult.OK Then
             My.Settings.Verzeichnis = IO.Path.GetDirectoryName(dlg.FileName)
             Try
-                Dim fs As New IO.FileStream(dlg.FileName, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+                Using fs As New IO.FileStream(dlg.FileName, IO.FileMode.Create, IO.FileAccess.Write)
                 Dim binaryWriter As New IO.BinaryWriter(fs)
 
                 binaryWriter.Write(My.Settings.AdrFirma)
@@ -287,6 +287,7 @@ Partial Public Class FormMain
                     binaryWriter.Write(t)
                 End If
                 fs.Close()
+                End Using
 
 
             Catch ex As Exception
