@@ -13,7 +13,7 @@ Partial Public Class FormMain
         odlg.Filter = "Designdatei *.sfdesign|*.sfdesign"
         Dim vn As Integer
         Dim far As Integer
-        Dim br As BinaryReader
+        Dim br As BinaryReader = Nothing
         Dim kopie As Boolean
         ' The initial directory is only set when the stored folder still exists.
         If Directory.Exists(My.Settings.Verzeichnis) = True Then
@@ -390,6 +390,7 @@ Partial Public Class FormMain
                 vn = br.ReadInt32()
                 ' Reset first so a picture from a previously loaded design does not remain when
                 ' this file has none.
+                If prg.Bild IsNot Nothing Then prg.Bild.Dispose()
                 prg.Bild = Nothing
                 If vn > 0 Then
                     ' ReadBytes returns fewer bytes at the end of the stream, and an empty result
@@ -430,7 +431,8 @@ Partial Public Class FormMain
                 If bildOrt = "Res" Then
                     If Not My.Settings.Bildpfad = "" Then
                         If File.Exists(My.Settings.Bildpfad) = True Then
-                            prg.Bild = Image.FromFile(My.Settings.Bildpfad)
+                            If prg.Bild IsNot Nothing Then prg.Bild.Dispose()
+                            prg.Bild = Image.FromStream(New MemoryStream(File.ReadAllBytes(My.Settings.Bildpfad)))
                         End If
                     End If
                 End If
@@ -443,6 +445,7 @@ Partial Public Class FormMain
                 Me.TrackBarHelligkeit.Value = My.Settings.MusterHelligkeit * 10
                 Me.TrackBarTransparenz.Value = My.Settings.MusterTransparenz
             Catch ex As Exception
+                If br IsNot Nothing Then br.Close()
                 MessageBox.Show(ex.Message)
             End Try
             ' This runs whether or not loading succeeded, so the preview reflects whatever
