@@ -16,7 +16,7 @@ Partial Public Class FormMain
         If save.ShowDialog() = DialogResult.OK Then
             My.Settings.Verzeichnis = IO.Path.GetDirectoryName(save.FileName)
             Try
-                Dim f As New IO.FileStream(save.FileName, IO.FileMode.OpenOrCreate, IO.FileAccess.Write)
+                Using f As New IO.FileStream(save.FileName, IO.FileMode.Create, IO.FileAccess.Write)
                 Dim w As New IO.BinaryWriter(f)
                 w.Write(My.Settings.AdrFirma)
                 w.Write(My.Settings.AdrName)
@@ -241,6 +241,7 @@ Partial Public Class FormMain
                     w.Write(Nulli)
                 End If
                 f.Close()
+                End Using
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
@@ -251,7 +252,8 @@ Partial Public Class FormMain
         If IO.File.Exists(My.Application.Info.DirectoryPath & "\" & My.Settings.Programmname & ".wmv") Then
             Try
                 Process.Start(My.Application.Info.DirectoryPath & "\" & My.Settings.Programmname & ".wmv")
-            Catch
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
             End Try
         Else
             Dim dr = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData)
@@ -259,7 +261,8 @@ Partial Public Class FormMain
             If IO.File.Exists(Pfad) Then
                 Try
                     Process.Start(Pfad)
-                Catch
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
                 End Try
             Else
                 If MessageBox.Show("Das Video muss erst vom Internet geladen werden. Das kann mehrere Minuten dauern. Wollen Sie dies?", "Lernvideo laden", MessageBoxButtons.YesNo) = DialogResult.Yes Then
