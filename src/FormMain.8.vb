@@ -7,6 +7,8 @@ Partial Public Class FormMain
         InitializeComponent()
     End Sub
 
+    Private adressenNichtGelesen As Boolean
+
     Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' Settings are saved before any dialog opens, so they persist even if a dialog throws.
@@ -24,7 +26,7 @@ Partial Public Class FormMain
             End If
 
             ' This runs last, so an exception in either dialog skips writing the address list.
-            DataSetAdressen.WriteXml(My.Settings.DateiAdressen)
+            If Not adressenNichtGelesen Then DataSetAdressen.WriteXml(My.Settings.DateiAdressen)
         Catch x As Exception
             MessageBox.Show(x.Message)
         End Try
@@ -34,11 +36,11 @@ Partial Public Class FormMain
     Private Sub FormMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         init()
         Try
-            ' A missing file leaves the address list empty. Read errors are ignored, so the list
-            ' may be partly filled.
+            ' A missing file leaves the address list empty. After a read error the list may be
+            ' partly filled, and it is not written back on close.
             If IO.File.Exists(My.Settings.DateiAdressen) Then DataSetAdressen.ReadXml(My.Settings.DateiAdressen)
         Catch ex As Exception
-
+            adressenNichtGelesen = True
         End Try
 
         TabControl1.SelectTab(My.Settings.TabSelect)
@@ -201,6 +203,7 @@ Partial Public Class FormMain
             rec.Height = PanelMusterBild.Height
             Dim lb As New LinearGradientBrush(rec, Color.FromArgb(150, 150, 150), Color.FromArgb(200, 200, 200), LinearGradientMode.Vertical)
             lb.SetBlendTriangularShape(0.2)
+            lb.Dispose()
 
             e.Graphics.PageUnit = GraphicsUnit.Pixel
 
@@ -257,6 +260,7 @@ Partial Public Class FormMain
             rec.Height = PanelMusterSchnitt.Height
             Dim lb As New LinearGradientBrush(rec, Color.FromArgb(100, 100, 100), Color.FromArgb(200, 200, 200), LinearGradientMode.Vertical)
             lb.SetBlendTriangularShape(0.2)
+            lb.Dispose()
 
             e.Graphics.PageUnit = GraphicsUnit.Pixel
 
