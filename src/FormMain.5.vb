@@ -321,6 +321,7 @@ Partial Public Class FormMain
             DataSetAdressen.WriteXml(dialogSave.FileName)
             ' The remembered path changes only after WriteXml has returned.
             My.Settings.DateiAdressen = dialogSave.FileName
+            adressenLesenFehlgeschlagen = False
         End If
     End Sub
 
@@ -347,6 +348,7 @@ Partial Public Class FormMain
                 End Using
                 ' The remembered path changes only after a load that did not throw.
                 My.Settings.DateiAdressen = dialogOpen.FileName
+                adressenLesenFehlgeschlagen = False
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try

@@ -26,6 +26,7 @@ Partial Public Class FormMain
     Friend WithEvents DesignSpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItemLernvideo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ButtonUpdate As System.Windows.Forms.Button
+    Private adressenLesenFehlgeschlagen As Boolean = False
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents DateiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SpeichernToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -86,8 +87,9 @@ Partial Public Class FormMain
             End If
 
 
-            ' This overwrites the address file with the full current data set.
-            DataSetAdressen.WriteXml(My.Settings.DateiAdressen)
+            ' This overwrites the address file with the full current data set, unless reading it failed at startup
+            ' and no address file was loaded or saved since.
+            If Not adressenLesenFehlgeschlagen Then DataSetAdressen.WriteXml(My.Settings.DateiAdressen)
 
 
         Catch ex As Exception
@@ -100,9 +102,11 @@ Partial Public Class FormMain
 
         Try
             ' A missing file or a failed read starts with whatever was loaded, possibly nothing.
-            ' On closing, that state is written back to the same file.
+            ' On closing, that state is written back to the same file only if reading did not fail.
             If System.IO.File.Exists(My.Settings.DateiAdressen) Then DataSetAdressen.ReadXml(My.Settings.DateiAdressen)
         Catch ex As Exception
+            adressenLesenFehlgeschlagen = True
+            MessageBox.Show(ex.Message)
         End Try
 
         TabControl1.SelectTab(My.Settings.TabSelect)
@@ -136,6 +140,7 @@ Partial Public Class FormMain
         ' These are pixels per millimetre. At 96 dpi this is 96 / 25.4, about 3.78.
         prg.mmX = hiergr.DpiX / 25.4F
         prg.mmY = hiergr.DpiY / 25.4F
+        hiergr.Dispose()
 
         ' The brightness setting is scaled by 10 for the track bar, so a setting of 1 gives the
         ' value 10.
@@ -254,6 +259,7 @@ Partial Public Class FormMain
 
             Dim pinsel_gr As New System.Drawing.Drawing2D.LinearGradientBrush(Rec_gr, Color.FromArgb(150, 150, 150), Color.FromArgb(200, 200, 200), Drawing2D.LinearGradientMode.Vertical)
             pinsel_gr.SetBlendTriangularShape(0.2F)
+            pinsel_gr.Dispose()
 
             e.Graphics.PageUnit = GraphicsUnit.Pixel
 
@@ -311,6 +317,7 @@ Partial Public Class FormMain
 
             Dim pinsel_gr As New System.Drawing.Drawing2D.LinearGradientBrush(Rec_gr, Color.FromArgb(100, 100, 100), Color.FromArgb(200, 200, 200), Drawing2D.LinearGradientMode.Vertical)
             pinsel_gr.SetBlendTriangularShape(0.2F)
+            pinsel_gr.Dispose()
 
             e.Graphics.PageUnit = GraphicsUnit.Pixel
 
