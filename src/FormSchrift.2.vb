@@ -72,7 +72,7 @@ Public Class FormSchrift
                 ' Val reads only the leading number, so "12pt" gives 12 and empty or non-numeric
                 ' text gives 0. A result outside 2 to 200 falls back to 8, and that value is
                 ' written back to the box.
-                Dim num As Single = Val(ComboBoxGröße.Text)
+                Dim num As Single = Val(ComboBoxGröße.Text.Replace(System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator, "."))
                 If num < 2 Or num > 200 Then
                     num = 8
                     ComboBoxGröße.Text = 8
@@ -118,34 +118,38 @@ Public Class FormSchrift
                     ' Indices run clockwise from top left, following ComboBoxSchatten. For
                     ' example, 4 (rechts unten) with 0.5 draws the shadow at 3.5, 3.5, before and
                     ' under the text.
+                    Dim schattenBrush As New SolidBrush(PictureBoxSchatten.BackColor)
                     Select Case ComboBoxSchatten.SelectedIndex
                         Case 0
-                            e.Graphics.DrawString("Muster", fo, New SolidBrush(PictureBoxSchatten.BackColor), 3 - NumericUpDownSchatten.Value, 3 - NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", fo, schattenBrush, 3 - NumericUpDownSchatten.Value, 3 - NumericUpDownSchatten.Value)
                         Case 1
-                            e.Graphics.DrawString("Muster", fo, New SolidBrush(PictureBoxSchatten.BackColor), 3, 3 - NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", fo, schattenBrush, 3, 3 - NumericUpDownSchatten.Value)
                         Case 2
-                            e.Graphics.DrawString("Muster", fo, New SolidBrush(PictureBoxSchatten.BackColor), 3 + NumericUpDownSchatten.Value, 3 - NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", fo, schattenBrush, 3 + NumericUpDownSchatten.Value, 3 - NumericUpDownSchatten.Value)
                         Case 3
-                            e.Graphics.DrawString("Muster", fo, New SolidBrush(PictureBoxSchatten.BackColor), 3 + NumericUpDownSchatten.Value, 3)
+                            e.Graphics.DrawString("Muster", fo, schattenBrush, 3 + NumericUpDownSchatten.Value, 3)
                         Case 4
-                            e.Graphics.DrawString("Muster", fo, New SolidBrush(PictureBoxSchatten.BackColor), 3 + NumericUpDownSchatten.Value, 3 + NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", fo, schattenBrush, 3 + NumericUpDownSchatten.Value, 3 + NumericUpDownSchatten.Value)
                         Case 5
-                            e.Graphics.DrawString("Muster", fo, New SolidBrush(PictureBoxSchatten.BackColor), 3, 3 + NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", fo, schattenBrush, 3, 3 + NumericUpDownSchatten.Value)
                         Case 6
-                            e.Graphics.DrawString("Muster", fo, New SolidBrush(PictureBoxSchatten.BackColor), 3 - NumericUpDownSchatten.Value, 3 + NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", fo, schattenBrush, 3 - NumericUpDownSchatten.Value, 3 + NumericUpDownSchatten.Value)
                         Case 7
-                            e.Graphics.DrawString("Muster", fo, New SolidBrush(PictureBoxSchatten.BackColor), 3 - NumericUpDownSchatten.Value, 3)
+                            e.Graphics.DrawString("Muster", fo, schattenBrush, 3 - NumericUpDownSchatten.Value, 3)
                     End Select
+                    schattenBrush.Dispose()
                 End If
 
 
                 ' Text zeichnen
 
                 e.Graphics.DrawString("Muster", fo, linGrBrush, 3, 3)
+                linGrBrush.Dispose()
+                fo.Dispose()
             Catch ex As Exception
-                ' Any error while building the font or brushes is shown as a message instead of
-                ' ending the paint.
-                MessageBox.Show(ex.Message)
+                ' Any error while building the font or brushes is drawn as text in the sample
+                ' instead of ending the paint.
+                e.Graphics.DrawString(ex.Message, Me.Font, Brushes.Red, 3, 3)
             End Try
         End If
     End Sub
