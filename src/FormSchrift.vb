@@ -81,7 +81,7 @@ Public Class FormSchrift
                     myStylesFont = myStylesFont Or FontStyle.Underline
                 End If
 
-                Dim tmpSize As Single = Val(ComboBoxGröße.Text)
+                Dim tmpSize As Single = Val(ComboBoxGröße.Text.Replace(Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator, "."))
                 ' Val gives 0 for non-numeric text, so any entry outside 2 to 200 falls back to 8,
                 ' and the box is corrected to 8.
                 If tmpSize < 2 Or tmpSize > 200 Then tmpSize = 8 : ComboBoxGröße.Text = 8
@@ -95,7 +95,7 @@ Public Class FormSchrift
                     End If
                 Next
                 If tmpSizeMuster < 1 Or tmpSizeMuster > 200 Then tmpSizeMuster = fnt.Size
-                Dim myFont As New Font(tmpName, tmpSizeMuster, myStylesFont)
+                Using myFont As New Font(tmpName, tmpSizeMuster, myStylesFont)
 
                 ' Painting is what turns the control values into fnt, so SetFont stores whatever
                 ' the sample last showed. A change that is never painted is never saved.
@@ -123,31 +123,35 @@ Public Class FormSchrift
                 ' The shadow is drawn before the text so the text covers it. The directions run
                 ' clockwise from 0 (top left) to 7 (left).
                 If CheckBoxSchatten.Checked = True Then
+                    Using shadowBrush As New SolidBrush(PictureBoxSchatten.BackColor)
                     Select Case ComboBoxSchatten.SelectedIndex
                         Case 0
-                            e.Graphics.DrawString("Muster", myFont, New SolidBrush(PictureBoxSchatten.BackColor), 3 - NumericUpDownSchatten.Value, 3 - NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", myFont, shadowBrush, 3 - NumericUpDownSchatten.Value, 3 - NumericUpDownSchatten.Value)
                         Case 1
-                            e.Graphics.DrawString("Muster", myFont, New SolidBrush(PictureBoxSchatten.BackColor), 3, 3 - NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", myFont, shadowBrush, 3, 3 - NumericUpDownSchatten.Value)
                         Case 2
-                            e.Graphics.DrawString("Muster", myFont, New SolidBrush(PictureBoxSchatten.BackColor), 3 + NumericUpDownSchatten.Value, 3 - NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", myFont, shadowBrush, 3 + NumericUpDownSchatten.Value, 3 - NumericUpDownSchatten.Value)
                         Case 3
-                            e.Graphics.DrawString("Muster", myFont, New SolidBrush(PictureBoxSchatten.BackColor), 3 + NumericUpDownSchatten.Value, 3)
+                            e.Graphics.DrawString("Muster", myFont, shadowBrush, 3 + NumericUpDownSchatten.Value, 3)
                         Case 4
-                            e.Graphics.DrawString("Muster", myFont, New SolidBrush(PictureBoxSchatten.BackColor), 3 + NumericUpDownSchatten.Value, 3 + NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", myFont, shadowBrush, 3 + NumericUpDownSchatten.Value, 3 + NumericUpDownSchatten.Value)
                         Case 5
-                            e.Graphics.DrawString("Muster", myFont, New SolidBrush(PictureBoxSchatten.BackColor), 3, 3 + NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", myFont, shadowBrush, 3, 3 + NumericUpDownSchatten.Value)
                         Case 6
-                            e.Graphics.DrawString("Muster", myFont, New SolidBrush(PictureBoxSchatten.BackColor), 3 - NumericUpDownSchatten.Value, 3 + NumericUpDownSchatten.Value)
+                            e.Graphics.DrawString("Muster", myFont, shadowBrush, 3 - NumericUpDownSchatten.Value, 3 + NumericUpDownSchatten.Value)
                         Case 7
-                            e.Graphics.DrawString("Muster", myFont, New SolidBrush(PictureBoxSchatten.BackColor), 3 - NumericUpDownSchatten.Value, 3)
+                            e.Graphics.DrawString("Muster", myFont, shadowBrush, 3 - NumericUpDownSchatten.Value, 3)
                     End Select
+                    End Using
                 End If
 
                 e.Graphics.DrawString("Muster", myFont, myBrush, 3, 3)
+                myBrush.Dispose()
+                End Using
 
 
             Catch ex As Exception
-                MessageBox.Show(ex.Message)
+                e.Graphics.DrawString(ex.Message, Me.Font, Brushes.Red, 3, 3)
             End Try
 
         End If

@@ -50,8 +50,19 @@ Public Class GestaltungTest
            End Sub)
         ' Die Schrift entsteht im Paint der Schriftprobe, wie beim Benutzer vor dem Klick auf OK.
         WartenBis(Function() dialog.fnt.Name = "DejaVu Serif" And dialog.fnt.Bold And dialog.fnt.Italic)
+        ' Unter deutscher Kultur (sie geht mit jedem Schritt auf den Programmthread) zeigt und liest das Feld die Größe mit Komma.
+        Dim kultur = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Ui(Sub() dialog.ComboBoxGröße.Text = "10,5")
+            Auslösen(dialog.ComboBoxGröße, "OnLostFocus", EventArgs.Empty)
+            Assert.Equal(10.5F, dialog.fnt.Size)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = kultur
+        End Try
         Ui(Sub() dialog.ButtonOk.PerformClick())
         Fertig(laufend)
+        Assert.Equal(10.5F, Einstellungen.Font.Size)
         Assert.Equal("DejaVu Serif", Einstellungen.Font.Name)
         Assert.True(Einstellungen.Font.Bold And Einstellungen.Font.Italic)
         Assert.Equal(Color.DarkRed.ToArgb(), Einstellungen.FontFarbe.ToArgb())
