@@ -12,6 +12,7 @@ Partial Public Class FormMain
         End If
 
         If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            Dim fsread As FileStream = Nothing
             Try
                 prg.Bild = Nothing
                 prg.bildHintergrund = Nothing
@@ -20,7 +21,7 @@ Partial Public Class FormMain
                 ' The file has no header, version or field lengths. Every value is read by
                 ' position, so the order and types below must match the writer exactly, or every
                 ' later field is misread.
-                Dim fsread As New FileStream(openFileDialog1.FileName, FileMode.Open, FileAccess.Read)
+                fsread = New FileStream(openFileDialog1.FileName, FileMode.Open, FileAccess.Read)
                 Dim binread As New BinaryReader(fsread)
 
                 ' ReadString expects a length-prefixed string (7-bit encoded length, UTF-8 by
@@ -451,8 +452,9 @@ Partial Public Class FormMain
                 TrackBarTransparenz.Value = CInt(My.Settings.MusterTransparenz)
 
             Catch ex As Exception
-                ' Any read error, including end of stream on a short file, only shows the message.
-                ' Settings already assigned before the error stay in place.
+                ' Any read error, including end of stream on a short file, closes the file and shows
+                ' the message. Settings already assigned before the error stay in place.
+                If fsread IsNot Nothing Then fsread.Close()
                 MessageBox.Show(ex.Message)
             End Try
 
