@@ -334,18 +334,19 @@ Partial Public Class FormMain
         dialogOpen.FileName = System.IO.Path.GetFileName(My.Settings.DateiAdressen)
         If dialogOpen.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
-                ' ReadXml adds to rows already present, so the table is emptied first and loading
-                ' replaces the list. If reading then fails, the table stays emptied or partly
-                ' filled.
-                DataSetAdressen.Tables("Adressen").Rows.Clear()
+                ' ReadXml adds to rows already present, so the file is read into an empty copy and
+                ' replaces the list only after reading succeeded. If reading fails, the list stays.
+                Dim gelesen As DataSet = DataSetAdressen.Clone()
                 Dim readerSettings As New System.Xml.XmlReaderSettings()
                 ' A file containing a DTD is rejected with an exception, shown below. With no
                 ' resolver, no external entities or documents are fetched while reading.
                 readerSettings.DtdProcessing = System.Xml.DtdProcessing.Prohibit
                 readerSettings.XmlResolver = Nothing
                 Using reader As System.Xml.XmlReader = System.Xml.XmlReader.Create(dialogOpen.FileName, readerSettings)
-                    DataSetAdressen.ReadXml(reader)
+                    gelesen.ReadXml(reader)
                 End Using
+                DataSetAdressen.Tables("Adressen").Rows.Clear()
+                DataSetAdressen.Merge(gelesen)
                 ' The remembered path changes only after a load that did not throw.
                 My.Settings.DateiAdressen = dialogOpen.FileName
                 adressenLesenFehlgeschlagen = False
@@ -362,17 +363,17 @@ Partial Public Class FormMain
             ' then position, post box, street, country, postcode, town, salutation, category.
             ' Reordering grid columns breaks this mapping. The same mapping appears in the
             ' double-click handler and must stay in step.
-            TextBoxAbsFirma.Text = DataGridView1.SelectedRows(0).Cells(0).Value
-            TextBoxAbsVorname.Text = DataGridView1.SelectedRows(0).Cells(2).Value
-            TextBoxAbsName.Text = DataGridView1.SelectedRows(0).Cells(1).Value
-            TextBoxAbsPos.Text = DataGridView1.SelectedRows(0).Cells(3).Value
-            TextBoxAbsPostfach.Text = DataGridView1.SelectedRows(0).Cells(4).Value
-            TextBoxAbsStraße.Text = DataGridView1.SelectedRows(0).Cells(5).Value
-            TextBoxAbsLand.Text = DataGridView1.SelectedRows(0).Cells(6).Value
-            TextBoxAbsPLZ.Text = DataGridView1.SelectedRows(0).Cells(7).Value
-            TextBoxAbsOrt.Text = DataGridView1.SelectedRows(0).Cells(8).Value
-            ComboBoxAnrede.Text = DataGridView1.SelectedRows(0).Cells(9).Value
-            ComboBoxKategorie.Text = DataGridView1.SelectedRows(0).Cells(10).Value
+            TextBoxAbsFirma.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(0).Value)
+            TextBoxAbsVorname.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(2).Value)
+            TextBoxAbsName.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(1).Value)
+            TextBoxAbsPos.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(3).Value)
+            TextBoxAbsPostfach.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(4).Value)
+            TextBoxAbsStraße.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(5).Value)
+            TextBoxAbsLand.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(6).Value)
+            TextBoxAbsPLZ.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(7).Value)
+            TextBoxAbsOrt.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(8).Value)
+            ComboBoxAnrede.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(9).Value)
+            ComboBoxKategorie.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(10).Value)
         End If
     End Sub
 
@@ -390,17 +391,17 @@ Partial Public Class FormMain
     Private Sub DataGridView1_CellDoubleClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         ' Same field mapping as the use-address button.
         If DataGridView1.SelectedRows.Count > 0 Then
-            TextBoxAbsFirma.Text = DataGridView1.SelectedRows(0).Cells(0).Value
-            TextBoxAbsVorname.Text = DataGridView1.SelectedRows(0).Cells(2).Value
-            TextBoxAbsName.Text = DataGridView1.SelectedRows(0).Cells(1).Value
-            TextBoxAbsPos.Text = DataGridView1.SelectedRows(0).Cells(3).Value
-            TextBoxAbsPostfach.Text = DataGridView1.SelectedRows(0).Cells(4).Value
-            TextBoxAbsStraße.Text = DataGridView1.SelectedRows(0).Cells(5).Value
-            TextBoxAbsLand.Text = DataGridView1.SelectedRows(0).Cells(6).Value
-            TextBoxAbsPLZ.Text = DataGridView1.SelectedRows(0).Cells(7).Value
-            TextBoxAbsOrt.Text = DataGridView1.SelectedRows(0).Cells(8).Value
-            ComboBoxAnrede.Text = DataGridView1.SelectedRows(0).Cells(9).Value
-            ComboBoxKategorie.Text = DataGridView1.SelectedRows(0).Cells(10).Value
+            TextBoxAbsFirma.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(0).Value)
+            TextBoxAbsVorname.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(2).Value)
+            TextBoxAbsName.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(1).Value)
+            TextBoxAbsPos.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(3).Value)
+            TextBoxAbsPostfach.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(4).Value)
+            TextBoxAbsStraße.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(5).Value)
+            TextBoxAbsLand.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(6).Value)
+            TextBoxAbsPLZ.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(7).Value)
+            TextBoxAbsOrt.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(8).Value)
+            ComboBoxAnrede.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(9).Value)
+            ComboBoxKategorie.Text = Convert.ToString(DataGridView1.SelectedRows(0).Cells(10).Value)
         End If
     End Sub
 

@@ -62,6 +62,17 @@ Public Class AdressTest
         Ui(Sub() f.ButtonAdresseLöschen.PerformClick())
         Assert.Equal(1, tabelle.Rows.Count)
         Assert.Equal("Meier", tabelle.Rows(0)("Nachname"))
+
+        ' Eine Zeile mit leeren Feldern (DBNull), etwa in FormAdressen angelegt, wird ebenso verwendet.
+        Ui(Sub()
+               Dim zeile = tabelle.NewRow()
+               zeile("Nachname") = "Ohne"
+               tabelle.Rows.Add(zeile)
+           End Sub)
+        Auswählen(1)
+        Ui(Sub() f.ButtonAdresseVerwenden.PerformClick())
+        Assert.Equal("Ohne", Einstellungen.AdrName)
+        Assert.Equal("", Einstellungen.AdrFirma)
     End Sub
 
     <Fact>
@@ -109,6 +120,16 @@ Public Class AdressTest
         Dim namen = f.DataSetAdressen.Tables("Adressen").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Nachname"))).ToArray()
         Assert.Equal({"Lang", "Kurz"}, namen)
         Assert.Equal(Today, f.DataSetAdressen.Tables("Adressen").Rows(0)("Erstelldatum"))
+
+        ' Eine beschädigte Datei: die Meldung erscheint, die Liste und die gemerkte Datei bleiben.
+        Dim kaputt = IO.Path.ChangeExtension(datei, ".kaputt.sfadr")
+        IO.File.WriteAllText(kaputt, "<DataSetAdressen><Adressen><Nachname>Halb</Nachname></Adressen><Adressen><Nach")
+        laufend = Starte(Sub() f.AdressenLadenToolStripMenuItem.PerformClick())
+        DateiWählen(kaputt)
+        Antworte("OK")
+        Fertig(laufend)
+        Assert.Equal({"Lang", "Kurz"}, f.DataSetAdressen.Tables("Adressen").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("Nachname"))).ToArray())
+        Assert.Equal(datei, Einstellungen.DateiAdressen)
     End Sub
 
 End Class
