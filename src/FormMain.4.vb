@@ -240,7 +240,7 @@ Partial Public Class FormMain
                 My.Settings.BildPositionTop = br.ReadSingle
                 ' 29 reserved Singles are read and discarded to keep the position.
                 For zaehler = 1 To 29
-                    Dim TextboxOffextX As Single = br.ReadSingle
+                    Dim Reserve As Single = br.ReadSingle
                 Next
 
                 Dim FontAbsenderFett As Boolean = br.ReadBoolean
