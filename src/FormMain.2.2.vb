@@ -364,7 +364,6 @@ Partial Public Class FormMain
                     Dim x As Integer = 0
                     bw.Write(x)
                 End If
-                myFs.Close()
                 End Using
             Catch ex As Exception
                 MessageBox.Show(ex.Message)

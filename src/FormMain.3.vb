@@ -325,7 +325,6 @@ Partial Public Class FormMain
                 End If
 
 
-                FileStrom.Close()
 
             Catch ex As Exception
                 ' Any exception during writing is only shown as its message. The method then

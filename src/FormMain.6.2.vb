@@ -286,7 +286,6 @@ Partial Public Class FormMain
                     t = 0
                     binaryWriter.Write(t)
                 End If
-                fs.Close()
                 End Using
 
 

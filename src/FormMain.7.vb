@@ -240,7 +240,6 @@ Partial Public Class FormMain
                     Dim Nulli As Integer = 0
                     w.Write(Nulli)
                 End If
-                f.Close()
                 End Using
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
