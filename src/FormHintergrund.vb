@@ -142,27 +142,20 @@ Public Class FormHintergrund
 
     Private Sub ButtonDurchsuchen_Click(sender As System.Object, e As System.EventArgs) Handles ButtonDurchsuchen.Click
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ' Image.FromFile throws if the chosen file is not a readable image.
+            Dim bild As Image
+            Try
+                bild = Image.FromFile(OpenFileDialog1.FileName)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Exit Sub
+            End Try
             If auswahl = "Hintergrund" Then
-                ' Image.FromFile throws if the chosen file is not a readable image.
-                Dim bild As Image
-                Try
-                    bild = Image.FromFile(OpenFileDialog1.FileName)
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                    Exit Sub
-                End Try
                 If prg.bildHintergrund IsNot Nothing Then prg.bildHintergrund.Dispose()
                 prg.bildHintergrund = bild
                 My.Settings.HintergrundFile = OpenFileDialog1.FileName
                 'Muster
             ElseIf auswahl = "Muster" Then
-                Dim bild As Image
-                Try
-                    bild = Image.FromFile(OpenFileDialog1.FileName)
-                Catch ex As Exception
-                    MessageBox.Show(ex.Message)
-                    Exit Sub
-                End Try
                 If prg.bildMuster IsNot Nothing Then prg.bildMuster.Dispose()
                 prg.bildMuster = bild
                 My.Settings.MusterFile = OpenFileDialog1.FileName
